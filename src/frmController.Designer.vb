@@ -33,7 +33,7 @@ Partial Class frmController
         Me.btnPeriodMinus1 = New System.Windows.Forms.Button()
         Me.btnStartStopPeriodClock = New System.Windows.Forms.Button()
         Me.btnResetClock = New System.Windows.Forms.Button()
-        Me.tsPeriodTime = New MD.Options.TimeSelect()
+        Me.tsPeriodTime = New GALRARIX.Options.TimeSelect()
         Me.btnSetTime = New System.Windows.Forms.Button()
         Me.shpOuter = New Microsoft.VisualBasic.PowerPacks.RectangleShape()
         Me.shpGoalHome = New Microsoft.VisualBasic.PowerPacks.OvalShape()
@@ -45,23 +45,23 @@ Partial Class frmController
         Me.ShapeContainer1 = New Microsoft.VisualBasic.PowerPacks.ShapeContainer()
         Me.lblGoalVisitor = New System.Windows.Forms.Label()
         Me.lblPenaltyIndicatorsVisitor = New System.Windows.Forms.Label()
-        Me.ledtPenaltyTimeVisitor2 = New MD.LED.LEDTime()
+        Me.ledtPenaltyTimeVisitor2 = New GALRARIX.LED.LEDTime()
         Me.lblPenaltyTimeVisitor = New System.Windows.Forms.Label()
-        Me.ledtPenaltyTimeVisitor1 = New MD.LED.LEDTime()
+        Me.ledtPenaltyTimeVisitor1 = New GALRARIX.LED.LEDTime()
         Me.lblPenaltyPlayerVisitor = New System.Windows.Forms.Label()
-        Me.lednPenaltyPlayerVisitor2 = New MD.LED.LEDNumber()
-        Me.lednPenaltyPlayerVisitor1 = New MD.LED.LEDNumber()
+        Me.lednPenaltyPlayerVisitor2 = New GALRARIX.LED.LEDNumber()
+        Me.lednPenaltyPlayerVisitor1 = New GALRARIX.LED.LEDNumber()
         Me.lblShotsOnGoalVisitor = New System.Windows.Forms.Label()
-        Me.lednShotsOnGoalVisitor = New MD.LED.LEDNumber()
-        Me.ledtPenaltyTimeHome2 = New MD.LED.LEDTime()
+        Me.lednShotsOnGoalVisitor = New GALRARIX.LED.LEDNumber()
+        Me.ledtPenaltyTimeHome2 = New GALRARIX.LED.LEDTime()
         Me.lblPenaltyTimeHome = New System.Windows.Forms.Label()
-        Me.ledtPenaltyTimeHome1 = New MD.LED.LEDTime()
+        Me.ledtPenaltyTimeHome1 = New GALRARIX.LED.LEDTime()
         Me.picScoreboardLogo = New System.Windows.Forms.PictureBox()
         Me.lblPenaltyPlayerHome = New System.Windows.Forms.Label()
-        Me.lednPenaltyPlayerHome2 = New MD.LED.LEDNumber()
-        Me.lednPenaltyPlayerHome1 = New MD.LED.LEDNumber()
+        Me.lednPenaltyPlayerHome2 = New GALRARIX.LED.LEDNumber()
+        Me.lednPenaltyPlayerHome1 = New GALRARIX.LED.LEDNumber()
         Me.lblShotsOnGoalHome = New System.Windows.Forms.Label()
-        Me.lednShotsOnGoalHome = New MD.LED.LEDNumber()
+        Me.lednShotsOnGoalHome = New GALRARIX.LED.LEDNumber()
         Me.lblPeriod = New System.Windows.Forms.Label()
         Me.picTeamLogoVisitor = New System.Windows.Forms.PictureBox()
         Me.lblTeamNameVisitor = New System.Windows.Forms.Label()
@@ -70,12 +70,12 @@ Partial Class frmController
         Me.lblPenaltyIndicatorsHome = New System.Windows.Forms.Label()
         Me.lblTeamNameHome = New System.Windows.Forms.Label()
         Me.lblCreatedBy = New System.Windows.Forms.Label()
-        Me.lednPeriod = New MD.LED.LEDNumber()
-        Me.lednScoreVisitor = New MD.LED.LEDNumber()
-        Me.lednScoreHome = New MD.LED.LEDNumber()
-        Me.ledtPeriodTime = New MD.LED.LEDTime()
-        Me.MyHighlight = New MD.Common.Highlight()
-        Me.tsPenaltyEditTime = New MD.Options.TimeSelect()
+        Me.lednPeriod = New GALRARIX.LED.LEDNumber()
+        Me.lednScoreVisitor = New GALRARIX.LED.LEDNumber()
+        Me.lednScoreHome = New GALRARIX.LED.LEDNumber()
+        Me.ledtPeriodTime = New GALRARIX.LED.LEDTime()
+        Me.MyHighlight = New GALRARIX.Common.Highlight()
+        Me.tsPenaltyEditTime = New GALRARIX.Options.TimeSelect()
         Me.lblPenaltyEditPlayer = New System.Windows.Forms.Label()
         Me.btnPenaltyEditSave = New System.Windows.Forms.Button()
         Me.btnNewPenaltyHome = New System.Windows.Forms.Button()
@@ -317,7 +317,7 @@ Partial Class frmController
         'ledtPenaltyTimeVisitor2
         '
         Me.ledtPenaltyTimeVisitor2.BackColor = System.Drawing.Color.Black
-        Me.ledtPenaltyTimeVisitor2.DigitType = MD.LED.LEDTypeEnum.Segments
+        Me.ledtPenaltyTimeVisitor2.DigitType = GALRARIX.LED.LEDTypeEnum.Segments
         Me.ledtPenaltyTimeVisitor2.FontDigitFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ledtPenaltyTimeVisitor2.FontSize = 45
         Me.ledtPenaltyTimeVisitor2.ForeColor = System.Drawing.Color.Red
@@ -333,7 +333,7 @@ Partial Class frmController
         Me.ledtPenaltyTimeVisitor2.Spacing = 7
         Me.ledtPenaltyTimeVisitor2.TabIndex = 42
         Me.ledtPenaltyTimeVisitor2.Text = "9:23"
-        Me.ledtPenaltyTimeVisitor2.TextMode = MD.LED.LEDTime.TextModeEnum.Interpreted
+        Me.ledtPenaltyTimeVisitor2.TextMode = GALRARIX.LED.LEDTime.TextModeEnum.Interpreted
         '
         'lblPenaltyTimeVisitor
         '
@@ -350,7 +350,7 @@ Partial Class frmController
         'ledtPenaltyTimeVisitor1
         '
         Me.ledtPenaltyTimeVisitor1.BackColor = System.Drawing.Color.Black
-        Me.ledtPenaltyTimeVisitor1.DigitType = MD.LED.LEDTypeEnum.Segments
+        Me.ledtPenaltyTimeVisitor1.DigitType = GALRARIX.LED.LEDTypeEnum.Segments
         Me.ledtPenaltyTimeVisitor1.FontDigitFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ledtPenaltyTimeVisitor1.FontSize = 45
         Me.ledtPenaltyTimeVisitor1.ForeColor = System.Drawing.Color.Red
@@ -366,7 +366,7 @@ Partial Class frmController
         Me.ledtPenaltyTimeVisitor1.Spacing = 7
         Me.ledtPenaltyTimeVisitor1.TabIndex = 40
         Me.ledtPenaltyTimeVisitor1.Text = "9:23"
-        Me.ledtPenaltyTimeVisitor1.TextMode = MD.LED.LEDTime.TextModeEnum.Interpreted
+        Me.ledtPenaltyTimeVisitor1.TextMode = GALRARIX.LED.LEDTime.TextModeEnum.Interpreted
         '
         'lblPenaltyPlayerVisitor
         '
@@ -383,7 +383,7 @@ Partial Class frmController
         'lednPenaltyPlayerVisitor2
         '
         Me.lednPenaltyPlayerVisitor2.BackColor = System.Drawing.Color.Black
-        Me.lednPenaltyPlayerVisitor2.DigitType = MD.LED.LEDTypeEnum.Segments
+        Me.lednPenaltyPlayerVisitor2.DigitType = GALRARIX.LED.LEDTypeEnum.Segments
         Me.lednPenaltyPlayerVisitor2.FontDigitFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lednPenaltyPlayerVisitor2.FontSize = 45
         Me.lednPenaltyPlayerVisitor2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
@@ -400,7 +400,7 @@ Partial Class frmController
         'lednPenaltyPlayerVisitor1
         '
         Me.lednPenaltyPlayerVisitor1.BackColor = System.Drawing.Color.Black
-        Me.lednPenaltyPlayerVisitor1.DigitType = MD.LED.LEDTypeEnum.Segments
+        Me.lednPenaltyPlayerVisitor1.DigitType = GALRARIX.LED.LEDTypeEnum.Segments
         Me.lednPenaltyPlayerVisitor1.FontDigitFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lednPenaltyPlayerVisitor1.FontSize = 45
         Me.lednPenaltyPlayerVisitor1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
@@ -429,7 +429,7 @@ Partial Class frmController
         'lednShotsOnGoalVisitor
         '
         Me.lednShotsOnGoalVisitor.BackColor = System.Drawing.Color.Black
-        Me.lednShotsOnGoalVisitor.DigitType = MD.LED.LEDTypeEnum.Segments
+        Me.lednShotsOnGoalVisitor.DigitType = GALRARIX.LED.LEDTypeEnum.Segments
         Me.lednShotsOnGoalVisitor.FontDigitFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lednShotsOnGoalVisitor.FontSize = 50
         Me.lednShotsOnGoalVisitor.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
@@ -446,7 +446,7 @@ Partial Class frmController
         'ledtPenaltyTimeHome2
         '
         Me.ledtPenaltyTimeHome2.BackColor = System.Drawing.Color.Black
-        Me.ledtPenaltyTimeHome2.DigitType = MD.LED.LEDTypeEnum.Segments
+        Me.ledtPenaltyTimeHome2.DigitType = GALRARIX.LED.LEDTypeEnum.Segments
         Me.ledtPenaltyTimeHome2.FontDigitFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ledtPenaltyTimeHome2.FontSize = 45
         Me.ledtPenaltyTimeHome2.ForeColor = System.Drawing.Color.Red
@@ -462,7 +462,7 @@ Partial Class frmController
         Me.ledtPenaltyTimeHome2.Spacing = 7
         Me.ledtPenaltyTimeHome2.TabIndex = 34
         Me.ledtPenaltyTimeHome2.Text = "9:23"
-        Me.ledtPenaltyTimeHome2.TextMode = MD.LED.LEDTime.TextModeEnum.Interpreted
+        Me.ledtPenaltyTimeHome2.TextMode = GALRARIX.LED.LEDTime.TextModeEnum.Interpreted
         '
         'lblPenaltyTimeHome
         '
@@ -479,7 +479,7 @@ Partial Class frmController
         'ledtPenaltyTimeHome1
         '
         Me.ledtPenaltyTimeHome1.BackColor = System.Drawing.Color.Black
-        Me.ledtPenaltyTimeHome1.DigitType = MD.LED.LEDTypeEnum.Segments
+        Me.ledtPenaltyTimeHome1.DigitType = GALRARIX.LED.LEDTypeEnum.Segments
         Me.ledtPenaltyTimeHome1.FontDigitFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ledtPenaltyTimeHome1.FontSize = 45
         Me.ledtPenaltyTimeHome1.ForeColor = System.Drawing.Color.Red
@@ -495,7 +495,7 @@ Partial Class frmController
         Me.ledtPenaltyTimeHome1.Spacing = 7
         Me.ledtPenaltyTimeHome1.TabIndex = 32
         Me.ledtPenaltyTimeHome1.Text = "9:23"
-        Me.ledtPenaltyTimeHome1.TextMode = MD.LED.LEDTime.TextModeEnum.Interpreted
+        Me.ledtPenaltyTimeHome1.TextMode = GALRARIX.LED.LEDTime.TextModeEnum.Interpreted
         '
         'picScoreboardLogo
         '
@@ -521,7 +521,7 @@ Partial Class frmController
         'lednPenaltyPlayerHome2
         '
         Me.lednPenaltyPlayerHome2.BackColor = System.Drawing.Color.Black
-        Me.lednPenaltyPlayerHome2.DigitType = MD.LED.LEDTypeEnum.Segments
+        Me.lednPenaltyPlayerHome2.DigitType = GALRARIX.LED.LEDTypeEnum.Segments
         Me.lednPenaltyPlayerHome2.FontDigitFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lednPenaltyPlayerHome2.FontSize = 45
         Me.lednPenaltyPlayerHome2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
@@ -538,7 +538,7 @@ Partial Class frmController
         'lednPenaltyPlayerHome1
         '
         Me.lednPenaltyPlayerHome1.BackColor = System.Drawing.Color.Black
-        Me.lednPenaltyPlayerHome1.DigitType = MD.LED.LEDTypeEnum.Segments
+        Me.lednPenaltyPlayerHome1.DigitType = GALRARIX.LED.LEDTypeEnum.Segments
         Me.lednPenaltyPlayerHome1.FontDigitFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lednPenaltyPlayerHome1.FontSize = 45
         Me.lednPenaltyPlayerHome1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
@@ -567,7 +567,7 @@ Partial Class frmController
         'lednShotsOnGoalHome
         '
         Me.lednShotsOnGoalHome.BackColor = System.Drawing.Color.Black
-        Me.lednShotsOnGoalHome.DigitType = MD.LED.LEDTypeEnum.Segments
+        Me.lednShotsOnGoalHome.DigitType = GALRARIX.LED.LEDTypeEnum.Segments
         Me.lednShotsOnGoalHome.FontDigitFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lednShotsOnGoalHome.FontSize = 50
         Me.lednShotsOnGoalHome.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
@@ -673,7 +673,7 @@ Partial Class frmController
         'lednPeriod
         '
         Me.lednPeriod.BackColor = System.Drawing.Color.Black
-        Me.lednPeriod.DigitType = MD.LED.LEDTypeEnum.Segments
+        Me.lednPeriod.DigitType = GALRARIX.LED.LEDTypeEnum.Segments
         Me.lednPeriod.FontDigitFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lednPeriod.FontSize = 55
         Me.lednPeriod.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer))
@@ -690,7 +690,7 @@ Partial Class frmController
         'lednScoreVisitor
         '
         Me.lednScoreVisitor.BackColor = System.Drawing.Color.Black
-        Me.lednScoreVisitor.DigitType = MD.LED.LEDTypeEnum.Segments
+        Me.lednScoreVisitor.DigitType = GALRARIX.LED.LEDTypeEnum.Segments
         Me.lednScoreVisitor.FontDigitFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lednScoreVisitor.FontSize = 55
         Me.lednScoreVisitor.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
@@ -707,7 +707,7 @@ Partial Class frmController
         'lednScoreHome
         '
         Me.lednScoreHome.BackColor = System.Drawing.Color.Black
-        Me.lednScoreHome.DigitType = MD.LED.LEDTypeEnum.Segments
+        Me.lednScoreHome.DigitType = GALRARIX.LED.LEDTypeEnum.Segments
         Me.lednScoreHome.FontDigitFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lednScoreHome.FontSize = 55
         Me.lednScoreHome.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
@@ -724,7 +724,7 @@ Partial Class frmController
         'ledtPeriodTime
         '
         Me.ledtPeriodTime.BackColor = System.Drawing.Color.Black
-        Me.ledtPeriodTime.DigitType = MD.LED.LEDTypeEnum.Segments
+        Me.ledtPeriodTime.DigitType = GALRARIX.LED.LEDTypeEnum.Segments
         Me.ledtPeriodTime.FontDigitFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ledtPeriodTime.FontSize = 75
         Me.ledtPeriodTime.ForeColor = System.Drawing.Color.Red
@@ -740,7 +740,7 @@ Partial Class frmController
         Me.ledtPeriodTime.Spacing = 18
         Me.ledtPeriodTime.TabIndex = 2
         Me.ledtPeriodTime.Text = "59:59"
-        Me.ledtPeriodTime.TextMode = MD.LED.LEDTime.TextModeEnum.Interpreted
+        Me.ledtPeriodTime.TextMode = GALRARIX.LED.LEDTime.TextModeEnum.Interpreted
         '
         'MyHighlight
         '
@@ -1267,7 +1267,7 @@ Partial Class frmController
     Friend WithEvents btnPeriodMinus1 As System.Windows.Forms.Button
     Friend WithEvents btnStartStopPeriodClock As System.Windows.Forms.Button
     Friend WithEvents btnResetClock As System.Windows.Forms.Button
-    Friend WithEvents tsPeriodTime As MD.Options.TimeSelect
+    Friend WithEvents tsPeriodTime As GALRARIX.Options.TimeSelect
     Friend WithEvents btnSetTime As System.Windows.Forms.Button
     Friend WithEvents shpOuter As Microsoft.VisualBasic.PowerPacks.RectangleShape
     Friend WithEvents shpGoalHome As Microsoft.VisualBasic.PowerPacks.OvalShape
@@ -1279,23 +1279,23 @@ Partial Class frmController
     Friend WithEvents ShapeContainer1 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
     Friend WithEvents lblGoalVisitor As System.Windows.Forms.Label
     Friend WithEvents lblPenaltyIndicatorsVisitor As System.Windows.Forms.Label
-    Friend WithEvents ledtPenaltyTimeVisitor2 As MD.LED.LEDTime
+    Friend WithEvents ledtPenaltyTimeVisitor2 As GALRARIX.LED.LEDTime
     Friend WithEvents lblPenaltyTimeVisitor As System.Windows.Forms.Label
-    Friend WithEvents ledtPenaltyTimeVisitor1 As MD.LED.LEDTime
+    Friend WithEvents ledtPenaltyTimeVisitor1 As GALRARIX.LED.LEDTime
     Friend WithEvents lblPenaltyPlayerVisitor As System.Windows.Forms.Label
-    Friend WithEvents lednPenaltyPlayerVisitor2 As MD.LED.LEDNumber
-    Friend WithEvents lednPenaltyPlayerVisitor1 As MD.LED.LEDNumber
+    Friend WithEvents lednPenaltyPlayerVisitor2 As GALRARIX.LED.LEDNumber
+    Friend WithEvents lednPenaltyPlayerVisitor1 As GALRARIX.LED.LEDNumber
     Friend WithEvents lblShotsOnGoalVisitor As System.Windows.Forms.Label
-    Friend WithEvents lednShotsOnGoalVisitor As MD.LED.LEDNumber
-    Friend WithEvents ledtPenaltyTimeHome2 As MD.LED.LEDTime
+    Friend WithEvents lednShotsOnGoalVisitor As GALRARIX.LED.LEDNumber
+    Friend WithEvents ledtPenaltyTimeHome2 As GALRARIX.LED.LEDTime
     Friend WithEvents lblPenaltyTimeHome As System.Windows.Forms.Label
-    Friend WithEvents ledtPenaltyTimeHome1 As MD.LED.LEDTime
+    Friend WithEvents ledtPenaltyTimeHome1 As GALRARIX.LED.LEDTime
     Friend WithEvents picScoreboardLogo As System.Windows.Forms.PictureBox
     Friend WithEvents lblPenaltyPlayerHome As System.Windows.Forms.Label
-    Friend WithEvents lednPenaltyPlayerHome2 As MD.LED.LEDNumber
-    Friend WithEvents lednPenaltyPlayerHome1 As MD.LED.LEDNumber
+    Friend WithEvents lednPenaltyPlayerHome2 As GALRARIX.LED.LEDNumber
+    Friend WithEvents lednPenaltyPlayerHome1 As GALRARIX.LED.LEDNumber
     Friend WithEvents lblShotsOnGoalHome As System.Windows.Forms.Label
-    Friend WithEvents lednShotsOnGoalHome As MD.LED.LEDNumber
+    Friend WithEvents lednShotsOnGoalHome As GALRARIX.LED.LEDNumber
     Friend WithEvents lblPeriod As System.Windows.Forms.Label
     Friend WithEvents picTeamLogoVisitor As System.Windows.Forms.PictureBox
     Friend WithEvents lblTeamNameVisitor As System.Windows.Forms.Label
@@ -1304,12 +1304,12 @@ Partial Class frmController
     Friend WithEvents lblPenaltyIndicatorsHome As System.Windows.Forms.Label
     Friend WithEvents lblTeamNameHome As System.Windows.Forms.Label
     Friend WithEvents lblCreatedBy As System.Windows.Forms.Label
-    Friend WithEvents lednPeriod As MD.LED.LEDNumber
-    Friend WithEvents lednScoreVisitor As MD.LED.LEDNumber
-    Friend WithEvents lednScoreHome As MD.LED.LEDNumber
-    Friend WithEvents ledtPeriodTime As MD.LED.LEDTime
-    Friend WithEvents MyHighlight As MD.Common.Highlight
-    Friend WithEvents tsPenaltyEditTime As MD.Options.TimeSelect
+    Friend WithEvents lednPeriod As GALRARIX.LED.LEDNumber
+    Friend WithEvents lednScoreVisitor As GALRARIX.LED.LEDNumber
+    Friend WithEvents lednScoreHome As GALRARIX.LED.LEDNumber
+    Friend WithEvents ledtPeriodTime As GALRARIX.LED.LEDTime
+    Friend WithEvents MyHighlight As GALRARIX.Common.Highlight
+    Friend WithEvents tsPenaltyEditTime As GALRARIX.Options.TimeSelect
     Friend WithEvents lblPenaltyEditPlayer As System.Windows.Forms.Label
     Friend WithEvents btnPenaltyEditSave As System.Windows.Forms.Button
     Friend WithEvents btnNewPenaltyHome As System.Windows.Forms.Button

@@ -1,5 +1,5 @@
-Imports MD.Common
-Imports MD.Options
+Imports GALRARIX.Common
+Imports GALRARIX.Options
 
 Partial Friend Class frmController
 
@@ -279,8 +279,53 @@ Partial Friend Class frmController
 
 #Region "Penalty Editing"
 
-    Private Sub btnPenaltyEditSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPenaltyEditSave.Click
+    ''' <summary>
+    ''' The penalty that Save writes: the team, and its place in that team's list (-1 for a new
+    ''' one). Nothing is being edited until New Penalty or Edit Selected is pressed.
+    ''' </summary>
+    Const cNoPenaltyEdit As Integer = -2
+    Dim m_PenaltyEditHome As Boolean
+    Dim m_PenaltyEditPlace As Integer = cNoPenaltyEdit
 
+    Private Sub btnPenaltyEditSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPenaltyEditSave.Click
+        If m_PenaltyEditPlace = cNoPenaltyEdit Then Exit Sub
+        Dim Player As Integer
+        If Not Integer.TryParse(txtPenaltyEditPlayer.Text, Player) OrElse Player < 0 OrElse Player > 99 Then
+            MsgBox("The player must be a number from 0 to 99.", MsgBoxStyle.Exclamation, "Penalty")
+            Exit Sub
+        End If
+        frmScoreboard.PenaltySave(m_PenaltyEditHome, m_PenaltyEditPlace, Player, tsPenaltyEditTime.Time)
+        m_PenaltyEditPlace = cNoPenaltyEdit
+    End Sub
+
+    ''' <summary>
+    ''' A new penalty starts as a minor one, two minutes, with the player still to be entered.
+    ''' </summary>
+    Private Sub btnNewPenalty_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNewPenaltyHome.Click, btnNewPenaltyVisitor.Click
+        m_PenaltyEditHome = sender Is btnNewPenaltyHome
+        m_PenaltyEditPlace = -1
+        txtPenaltyEditPlayer.Text = ""
+        tsPenaltyEditTime.Time = New TimeSpan(0, 2, 0)
+        txtPenaltyEditPlayer.Focus()
+    End Sub
+
+    Private Sub btnEditPenalty_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditPenaltyHome.Click, btnEditPenaltyVisitor.Click
+        Dim Home As Boolean = sender Is btnEditPenaltyHome
+        Dim Grid As DataGridView = If(Home, dgvPenaltyListHome, dgvPenaltyListVisitor)
+        If Grid.CurrentRow Is Nothing Then Exit Sub
+        m_PenaltyEditHome = Home
+        m_PenaltyEditPlace = Grid.CurrentRow.Index
+        txtPenaltyEditPlayer.Text = CStr(frmScoreboard.Penalties(Home)(m_PenaltyEditPlace).Player)
+        tsPenaltyEditTime.Time = frmScoreboard.Penalties(Home)(m_PenaltyEditPlace).Time
+    End Sub
+
+    Private Sub btnDeletePenalty_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeletePenaltyHome.Click, btnDeletePenaltyVisitor.Click
+        Dim Home As Boolean = sender Is btnDeletePenaltyHome
+        Dim Grid As DataGridView = If(Home, dgvPenaltyListHome, dgvPenaltyListVisitor)
+        If Grid.CurrentRow Is Nothing Then Exit Sub
+        frmScoreboard.PenaltyDelete(Home, Grid.CurrentRow.Index)
+        ' The places behind it have moved up, so an edit in progress ends here.
+        m_PenaltyEditPlace = cNoPenaltyEdit
     End Sub
 
 #End Region  'Penalty Editing

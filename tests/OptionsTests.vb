@@ -1,0 +1,232 @@
+Public Class OptionsTests
+
+    ''' <summary>
+    ''' Runs a test of the options dialog on the forms' thread, then puts SBOptions and the saved
+    ''' options back. The test gets the options as they were before.
+    ''' </summary>
+    Private Shared Sub WithOptionsRestored(ByVal Test As Action(Of GALRARIX.Options.OptionStore))
+        Dim Before As New GALRARIX.Options.OptionStore
+        Before.Copy(SBOptions)
+        Try
+            UI.Run(Sub() Test(Before))
+        Finally
+            SBOptions.Copy(Before)
+            Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\" & AppName, False)
+        End Try
+    End Sub
+
+    ''' <summary>What a start of the program would load: the options before, then the saved ones.</summary>
+    Private Shared Function Saved(ByVal Before As GALRARIX.Options.OptionStore) As GALRARIX.Options.OptionStore
+        Saved = New GALRARIX.Options.OptionStore
+        Saved.Copy(Before)
+        Saved.LoadFromRegistry(AppName)
+    End Function
+
+    <Fact>
+    Public Sub OkKeepsAndSavesEveryChange()
+        WithOptionsRestored(
+            Sub(Before)
+                Dim f As New frmOptions
+                f.Show()
+                f.ksHorn.KeyCode = Keys.Z
+                f.csScores.SelectedColor = Color.Blue
+                f.udSelectedThickness.Value = 5
+                f.tsGoal.Text = "Tor"
+                f.psTeamLogoHome.Picture = "logo.png"
+                f.ssHorn.Sound = "horn2.wav"
+                f.tsPeriodLength.Time = New TimeSpan(0, 15, 30)
+                Dim Direction As ComboBox = f.dirClockDirection.Controls.OfType(Of ComboBox).Single()
+                Direction.SelectedIndex = GALRARIX.Timing.TimeKeeper.CountDirectionEnum.Up
+                UI.Raise(Direction, "OnSelectionChangeCommitted", EventArgs.Empty)
+                Dim Digits As ComboBox = f.dsDigitType.Controls.OfType(Of ComboBox).Single()
+                Digits.SelectedIndex = GALRARIX.LED.LEDTypeEnum.Font
+                UI.Raise(Digits, "OnSelectionChangeCommitted", EventArgs.Empty)
+                UI.Raise(f.chkSaveWindowState, "OnClick", EventArgs.Empty)
+                f.btnOk.PerformClick()
+                For Each s As GALRARIX.Options.OptionStore In {SBOptions, Saved(Before)}
+                    Assert.Equal(Keys.Z, s.Key("Horn"))
+                    Assert.Equal(Color.Blue.ToArgb(), s.Color("Scores").ToArgb())
+                    Assert.Equal("5", s.Text("SelectedThickness"))
+                    Assert.Equal("Tor", s.Text("Goal"))
+                    Assert.Equal("logo.png", s.Picture("TeamLogoHome"))
+                    Assert.Equal("horn2.wav", s.Sound("Horn"))
+                    Assert.Equal(New TimeSpan(0, 15, 30), s.Time("PeriodLength"))
+                    Assert.Equal(GALRARIX.Timing.TimeKeeper.CountDirectionEnum.Up, s.ClockDirection("ClockDirection"))
+                    Assert.Equal(GALRARIX.LED.LEDTypeEnum.Font, s.DigitType("DigitType"))
+                    Assert.Equal("0", s.Text("SaveWindowState"))
+                Next
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CancelAndCloseChangeNothing()
+        WithOptionsRestored(
+            Sub(Before)
+                Dim f As New frmOptions
+                f.Show()
+                f.tsGoal.Text = "Cancelled"
+                f.btnCancel.PerformClick()
+                f = New frmOptions
+                f.Show()
+                f.tsGoal.Text = "Closed"
+                f.Close()
+                Assert.Equal(Before.Text("Goal"), SBOptions.Text("Goal"))
+                Assert.Equal(Before.Text("Goal"), Saved(Before).Text("Goal"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ResetButtonsAskFirst()
+        WithOptionsRestored(
+            Sub(Before)
+                Dim f As New frmOptions
+                f.Show()
+                f.ksHorn.KeyCode = Keys.Z
+                f.csScores.SelectedColor = Color.Blue
+                f.tsGoal.Text = "Tor"
+                For Each b As Button In {f.btnResetKeys, f.btnResetColors, f.btnResetAllText}
+                    UI.Answer("No")
+                    b.PerformClick()
+                Next
+                Assert.Equal(Keys.Z, f.ksHorn.KeyCode)
+                Assert.Equal(Color.Blue, f.csScores.SelectedColor)
+                Assert.Equal("Tor", f.tsGoal.Text)
+                For Each b As Button In {f.btnResetKeys, f.btnResetColors, f.btnResetAllText}
+                    Dim Shown = UI.Answer("Yes")
+                    b.PerformClick()
+                    Console.Error.WriteLine("DBG " & Shown() & " / " & f.ksHorn.KeyCode.ToString() & " " & f.tsGoal.Text)
+                Next
+                Assert.Equal(Before.KeyDefault("Horn"), f.ksHorn.KeyCode)
+                Assert.Equal(Before.ColorDefault("Scores"), f.csScores.SelectedColor)
+                Assert.Equal("Goal", f.tsGoal.Text)
+                f.btnOk.PerformClick()
+                Assert.Equal(Before.KeyDefault("Horn"), SBOptions.Key("Horn"))
+                Assert.Equal(Before.ColorDefault("Scores"), SBOptions.Color("Scores"))
+                Assert.Equal("Goal", SBOptions.Text("Goal"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ClickingAKeyBoxAndPressingAKeyChangesThatKey()
+        WithOptionsRestored(
+            Sub(Before)
+                Dim f As New frmOptions
+                f.Show()
+                Dim Box As TextBox = f.ksHorn.Controls.OfType(Of TextBox).Single()
+                UI.Raise(Box, "OnKeyDown", New KeyEventArgs(Keys.Q))
+                Assert.Equal(Before.Key("Horn"), f.ksHorn.KeyCode)
+                UI.Raise(Box, "OnClick", EventArgs.Empty)
+                Assert.Equal(f.ksHorn.BackColorActive, Box.BackColor)
+                UI.Raise(Box, "OnKeyDown", New KeyEventArgs(Keys.Tab))
+                Assert.Equal(Keys.Tab, f.ksHorn.KeyCode)
+                Assert.NotEqual(f.ksHorn.BackColorActive, Box.BackColor)
+                f.btnOk.PerformClick()
+                Assert.Equal(Keys.Tab, SBOptions.Key("Horn"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ShowControlScreenStaysUncheckedWithoutLicence()
+        UI.Run(Sub()
+                   Dim f As New frmOptions
+                   f.Show()
+                   UI.Raise(f.chkShowControlScreen, "OnClick", EventArgs.Empty)
+                   Assert.Equal(CheckState.Unchecked, f.chkShowControlScreen.CheckState)
+                   f.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub StoreKeepsKindsApartAndCopyBringsDefaults()
+        Dim s As New GALRARIX.Options.OptionStore
+        s.Add(GALRARIX.Options.OptionKind.Color, "ShotsOnGoal", Color.Orange)
+        s.Add(GALRARIX.Options.OptionKind.Text, "ShotsOnGoal", "Shots On Goal")
+        s.Add(GALRARIX.Options.OptionKind.Sound, "Buzzer", "Buzzer.wav")
+        s.Add(GALRARIX.Options.OptionKind.Key, "Buzzer", Keys.B)
+        s.Text("ShotsOnGoal") = "SOG"
+        s.Sound("Buzzer") = "Other.wav"
+        Assert.Equal(Color.Orange, s.Color("ShotsOnGoal"))
+        Assert.Equal(Keys.B, s.Key("Buzzer"))
+        Assert.Throws(Of KeyNotFoundException)(Function() s.Picture("Buzzer"))
+        Dim c As New GALRARIX.Options.OptionStore
+        c.Add(GALRARIX.Options.OptionKind.Text, "Old", "x")
+        c.Copy(s)
+        Assert.Equal("Other.wav", c.Sound("Buzzer"))
+        Assert.Equal("Buzzer.wav", c.SoundDefault("Buzzer"))
+        Assert.Equal(Keys.B, c.KeyDefault("Buzzer"))
+        Assert.Throws(Of KeyNotFoundException)(Function() c.Text("Old"))
+        c.Text("ShotsOnGoal") = "Copy"
+        Assert.Equal("SOG", s.Text("ShotsOnGoal"))
+    End Sub
+
+    Private Shared Function OneOfEachKind() As GALRARIX.Options.OptionStore
+        OneOfEachKind = New GALRARIX.Options.OptionStore
+        OneOfEachKind.Add(GALRARIX.Options.OptionKind.Text, "A", "text")
+        OneOfEachKind.Add(GALRARIX.Options.OptionKind.Picture, "A", "")
+        OneOfEachKind.Add(GALRARIX.Options.OptionKind.Sound, "A", "a.wav")
+        OneOfEachKind.Add(GALRARIX.Options.OptionKind.Time, "A", TimeSpan.Zero)
+        OneOfEachKind.Add(GALRARIX.Options.OptionKind.ClockDirection, "A", GALRARIX.Timing.TimeKeeper.CountDirectionEnum.Down)
+        OneOfEachKind.Add(GALRARIX.Options.OptionKind.DigitType, "A", GALRARIX.LED.LEDTypeEnum.Segments)
+        OneOfEachKind.Add(GALRARIX.Options.OptionKind.Key, "A", Keys.A)
+        OneOfEachKind.Add(GALRARIX.Options.OptionKind.Color, "A", Color.White)
+    End Function
+
+    <Fact>
+    Public Sub StoreSurvivesTheRegistry()
+        Const TestApp As String = "Hockey Scoreboard Pro Tests"
+        Dim Loaded As GALRARIX.Options.OptionStore = OneOfEachKind()
+        Dim s As GALRARIX.Options.OptionStore = OneOfEachKind()
+        s.Text("A") = "Ä 1,5"
+        s.Picture("A") = "C:\logo.png"
+        s.Sound("A") = ""
+        s.Time("A") = New TimeSpan(1, 2, 3, 4)
+        s.ClockDirection("A") = GALRARIX.Timing.TimeKeeper.CountDirectionEnum.Up
+        s.DigitType("A") = GALRARIX.LED.LEDTypeEnum.Font
+        s.Key("A") = Keys.Left
+        s.Color("A") = Color.FromArgb(10, 20, 30, 40)
+        Try
+            Loaded.LoadFromRegistry(TestApp)
+            Assert.Equal("text", Loaded.Text("A"))
+            s.SaveToRegistry(TestApp)
+            Loaded.Add(GALRARIX.Options.OptionKind.Text, "NotSaved", "kept")
+            Loaded.LoadFromRegistry(TestApp)
+            Assert.Equal("Ä 1,5", Loaded.Text("A"))
+            Assert.Equal("C:\logo.png", Loaded.Picture("A"))
+            Assert.Equal("", Loaded.Sound("A"))
+            Assert.Equal(New TimeSpan(1, 2, 3, 4), Loaded.Time("A"))
+            Assert.Equal(GALRARIX.Timing.TimeKeeper.CountDirectionEnum.Up, Loaded.ClockDirection("A"))
+            Assert.Equal(GALRARIX.LED.LEDTypeEnum.Font, Loaded.DigitType("A"))
+            Assert.Equal(Keys.Left, Loaded.Key("A"))
+            Assert.Equal(Color.FromArgb(10, 20, 30, 40).ToArgb(), Loaded.Color("A").ToArgb())
+            Assert.Equal("kept", Loaded.Text("NotSaved"))
+        Finally
+            Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\" & TestApp, False)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TimeSelectKeepsWithinItsMaxima()
+        UI.Run(Sub()
+                   Using Host As New Form
+                       Dim t As New GALRARIX.Options.TimeSelect With {.MaxHours = 0, .MaxMinutes = 19, .MaxSeconds = 59}
+                       Dim Raised As Integer = 0
+                       AddHandler t.TimeChanged, Sub() Raised += 1
+                       Host.Controls.Add(t)
+                       Host.Show()
+                       Dim Parts = t.Controls.OfType(Of NumericUpDown).ToList()
+                       Assert.Equal({False, True, True}, Parts.Select(Function(p) p.Visible))
+                       t.Time = New TimeSpan(0, 25, 0)
+                       Assert.Equal(New TimeSpan(0, 19, 59), t.Time)
+                       t.Time = New TimeSpan(0, 19, 59)
+                       Assert.Equal(1, Raised)
+                       Parts(2).Value = 30
+                       Assert.Equal(New TimeSpan(0, 19, 30), t.Time)
+                       Assert.Equal(2, Raised)
+                       t.MaxMinutes = 99
+                       t.Time = New TimeSpan(1, 30, 0)
+                       Assert.Equal(New TimeSpan(0, 90, 0), t.Time)
+                   End Using
+               End Sub)
+    End Sub
+
+End Class

@@ -1,0 +1,109 @@
+Imports System.Threading
+
+' The forms' default instances are shared, so the tests run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs test code on one thread, the one that makes the forms, as the program does, and answers
+''' the message boxes that the program shows.
+''' </summary>
+Friend Module UI
+
+    Private ReadOnly Work As New Concurrent.BlockingCollection(Of Action)
+    Private ReadOnly Worker As Thread = StartWorker()
+
+    Private Function StartWorker() As Thread
+        Dim t As New Thread(Sub()
+                                For Each a As Action In Work.GetConsumingEnumerable()
+                                    a()
+                                Next
+                            End Sub)
+        t.IsBackground = True
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        Return t
+    End Function
+
+    ''' <summary>Runs the test on the forms' thread and throws what it threw.</summary>
+    Friend Sub Run(ByVal Test As Action)
+        Dim Failure As Exception = Nothing
+        Using Done As New ManualResetEventSlim
+            Work.Add(Sub()
+                         Try
+                             Test()
+                         Catch ex As Exception
+                             Failure = ex
+                         Finally
+                             Done.Set()
+                         End Try
+                     End Sub)
+            Done.Wait()
+        End Using
+        If Failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure).Throw()
+    End Sub
+
+    ''' <summary>Lets the forms handle their messages and timers for the given time.</summary>
+    Friend Sub Pump(Optional ByVal Milliseconds As Integer = 50)
+        Dim Until As Date = Now.AddMilliseconds(Milliseconds)
+        Do
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop While Now < Until
+    End Sub
+
+    ''' <summary>
+    ''' Calls a control's protected On... method, as a real key, click or focus change would, so
+    ''' that its events and the handlers behind them run.
+    ''' </summary>
+    Friend Sub Raise(ByVal Target As Control, ByVal Method As String, ByVal Args As EventArgs)
+        Dim m = Target.GetType().GetMethod(Method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public, Nothing, {Args.GetType()}, Nothing)
+        m.Invoke(Target, {Args})
+    End Sub
+
+    ''' <summary>Presses and lets go of a key on a form, as the keyboard would.</summary>
+    Friend Sub Press(ByVal Target As Form, ByVal Key As Keys)
+        Raise(Target, "OnKeyDown", New KeyEventArgs(Key))
+        Raise(Target, "OnKeyUp", New KeyEventArgs(Key))
+    End Sub
+
+    ''' <summary>
+    ''' Clicks the button with the given text on the next message box that opens, and returns a
+    ''' function that gives the text that box showed.
+    ''' </summary>
+    Friend Function Answer(ByVal ButtonText As String) As Func(Of String)
+        Dim Shown As String = Nothing
+        Dim Timer As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler Timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms
+                                       Dim b As Button = FindButton(f, ButtonText)
+                                       If f.Modal AndAlso b IsNot Nothing Then
+                                           Timer.Stop()
+                                           Shown = String.Join(" ", AllText(f))
+                                           b.PerformClick()
+                                           Exit For
+                                       End If
+                                   Next
+                               End Sub
+        Timer.Start()
+        Return Function() Shown
+    End Function
+
+    Private Function FindButton(ByVal Parent As Control, ByVal Text As String) As Button
+        For Each c As Control In Parent.Controls
+            If TypeOf c Is Button AndAlso c.Text.Replace("&", "") = Text Then Return DirectCast(c, Button)
+            Dim Inner As Button = FindButton(c, Text)
+            If Inner IsNot Nothing Then Return Inner
+        Next
+        Return Nothing
+    End Function
+
+    Private Iterator Function AllText(ByVal Parent As Control) As IEnumerable(Of String)
+        Yield Parent.Text
+        For Each c As Control In Parent.Controls
+            For Each t As String In AllText(c)
+                Yield t
+            Next
+        Next
+    End Function
+
+End Module
