@@ -22,7 +22,7 @@ Friend Module MainModule
     Private Function LoadOptions() As GALRARIX.Options.OptionStore
         Dim Store As New GALRARIX.Options.OptionStore
         Dim Orange As Color = Color.FromArgb(255, 128, 0)
-        Dim SoundFolder As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(MainModule).Assembly.Location), "Sounds")
+        Dim SoundFolder As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sounds")
 
         Store.Add(GALRARIX.Options.OptionKind.Key, "StartStopAllClocks", Keys.Space)
         Store.Add(GALRARIX.Options.OptionKind.Key, "StartStopPeriodClock", Keys.P)

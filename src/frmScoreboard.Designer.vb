@@ -95,6 +95,7 @@ Partial Class frmScoreboard
         Me.lednScoreHome.PaddingVertical = 6
         Me.lednScoreHome.Size = New System.Drawing.Size(150, 96)
         Me.lednScoreHome.Spacing = 12
+        Me.lednScoreHome.TabStop = False
         Me.lednScoreHome.TabIndex = 1
         '
         'picTeamLogoHome
@@ -140,6 +141,7 @@ Partial Class frmScoreboard
         Me.lednShotsOnGoalHome.PaddingVertical = 5
         Me.lednShotsOnGoalHome.Size = New System.Drawing.Size(80, 60)
         Me.lednShotsOnGoalHome.Spacing = 10
+        Me.lednShotsOnGoalHome.TabStop = False
         Me.lednShotsOnGoalHome.TabIndex = 5
         '
         'lblPenaltyPlayerHome
@@ -176,6 +178,7 @@ Partial Class frmScoreboard
         Me.lednPenaltyPlayerHome1.PaddingVertical = 4
         Me.lednPenaltyPlayerHome1.Size = New System.Drawing.Size(65, 53)
         Me.lednPenaltyPlayerHome1.Spacing = 7
+        Me.lednPenaltyPlayerHome1.TabStop = False
         Me.lednPenaltyPlayerHome1.TabIndex = 8
         '
         'ledtPenaltyTimeHome1
@@ -193,6 +196,7 @@ Partial Class frmScoreboard
         Me.ledtPenaltyTimeHome1.ShowSeparators = True
         Me.ledtPenaltyTimeHome1.Size = New System.Drawing.Size(127, 53)
         Me.ledtPenaltyTimeHome1.Spacing = 7
+        Me.ledtPenaltyTimeHome1.TabStop = False
         Me.ledtPenaltyTimeHome1.TextMode = GALRARIX.LED.LEDTime.TextModeEnum.Interpreted
         Me.ledtPenaltyTimeHome1.TabIndex = 9
         '
@@ -208,6 +212,7 @@ Partial Class frmScoreboard
         Me.lednPenaltyPlayerHome2.PaddingVertical = 4
         Me.lednPenaltyPlayerHome2.Size = New System.Drawing.Size(65, 53)
         Me.lednPenaltyPlayerHome2.Spacing = 7
+        Me.lednPenaltyPlayerHome2.TabStop = False
         Me.lednPenaltyPlayerHome2.TabIndex = 10
         '
         'ledtPenaltyTimeHome2
@@ -225,6 +230,7 @@ Partial Class frmScoreboard
         Me.ledtPenaltyTimeHome2.ShowSeparators = True
         Me.ledtPenaltyTimeHome2.Size = New System.Drawing.Size(127, 53)
         Me.ledtPenaltyTimeHome2.Spacing = 7
+        Me.ledtPenaltyTimeHome2.TabStop = False
         Me.ledtPenaltyTimeHome2.TextMode = GALRARIX.LED.LEDTime.TextModeEnum.Interpreted
         Me.ledtPenaltyTimeHome2.TabIndex = 11
         '
@@ -262,6 +268,7 @@ Partial Class frmScoreboard
         Me.lednScoreVisitor.PaddingVertical = 6
         Me.lednScoreVisitor.Size = New System.Drawing.Size(150, 96)
         Me.lednScoreVisitor.Spacing = 12
+        Me.lednScoreVisitor.TabStop = False
         Me.lednScoreVisitor.TabIndex = 14
         '
         'picTeamLogoVisitor
@@ -307,6 +314,7 @@ Partial Class frmScoreboard
         Me.lednShotsOnGoalVisitor.PaddingVertical = 5
         Me.lednShotsOnGoalVisitor.Size = New System.Drawing.Size(80, 60)
         Me.lednShotsOnGoalVisitor.Spacing = 10
+        Me.lednShotsOnGoalVisitor.TabStop = False
         Me.lednShotsOnGoalVisitor.TabIndex = 18
         '
         'lblPenaltyPlayerVisitor
@@ -343,6 +351,7 @@ Partial Class frmScoreboard
         Me.lednPenaltyPlayerVisitor1.PaddingVertical = 4
         Me.lednPenaltyPlayerVisitor1.Size = New System.Drawing.Size(65, 53)
         Me.lednPenaltyPlayerVisitor1.Spacing = 7
+        Me.lednPenaltyPlayerVisitor1.TabStop = False
         Me.lednPenaltyPlayerVisitor1.TabIndex = 21
         '
         'ledtPenaltyTimeVisitor1
@@ -360,6 +369,7 @@ Partial Class frmScoreboard
         Me.ledtPenaltyTimeVisitor1.ShowSeparators = True
         Me.ledtPenaltyTimeVisitor1.Size = New System.Drawing.Size(127, 53)
         Me.ledtPenaltyTimeVisitor1.Spacing = 7
+        Me.ledtPenaltyTimeVisitor1.TabStop = False
         Me.ledtPenaltyTimeVisitor1.TextMode = GALRARIX.LED.LEDTime.TextModeEnum.Interpreted
         Me.ledtPenaltyTimeVisitor1.TabIndex = 22
         '
@@ -375,6 +385,7 @@ Partial Class frmScoreboard
         Me.lednPenaltyPlayerVisitor2.PaddingVertical = 4
         Me.lednPenaltyPlayerVisitor2.Size = New System.Drawing.Size(65, 53)
         Me.lednPenaltyPlayerVisitor2.Spacing = 7
+        Me.lednPenaltyPlayerVisitor2.TabStop = False
         Me.lednPenaltyPlayerVisitor2.TabIndex = 23
         '
         'ledtPenaltyTimeVisitor2
@@ -392,6 +403,7 @@ Partial Class frmScoreboard
         Me.ledtPenaltyTimeVisitor2.ShowSeparators = True
         Me.ledtPenaltyTimeVisitor2.Size = New System.Drawing.Size(127, 53)
         Me.ledtPenaltyTimeVisitor2.Spacing = 7
+        Me.ledtPenaltyTimeVisitor2.TabStop = False
         Me.ledtPenaltyTimeVisitor2.TextMode = GALRARIX.LED.LEDTime.TextModeEnum.Interpreted
         Me.ledtPenaltyTimeVisitor2.TabIndex = 24
         '
@@ -421,6 +433,7 @@ Partial Class frmScoreboard
         Me.ledtPeriodTime.ShowSeparators = True
         Me.ledtPeriodTime.Size = New System.Drawing.Size(332, 108)
         Me.ledtPeriodTime.Spacing = 18
+        Me.ledtPeriodTime.TabStop = False
         Me.ledtPeriodTime.TextMode = GALRARIX.LED.LEDTime.TextModeEnum.Interpreted
         Me.ledtPeriodTime.TabIndex = 26
         '
@@ -449,6 +462,7 @@ Partial Class frmScoreboard
         Me.lednPeriod.PaddingVertical = 5
         Me.lednPeriod.Size = New System.Drawing.Size(60, 90)
         Me.lednPeriod.Spacing = 10
+        Me.lednPeriod.TabStop = False
         Me.lednPeriod.TabIndex = 28
         '
         'lblPeriod

@@ -330,9 +330,9 @@ Public Class frmScoreboard
             If m_ShowTimeOfDay Then
                 c("ledtPeriodTime").Text = Now.ToString("H:mm")
             ElseIf hTimeOut.Running Then
-                DirectCast(c("ledtPeriodTime"), LEDTime).Time = Shown(hTimeOut.Time)
+                DirectCast(c("ledtPeriodTime"), LEDTime).Time = AsShown(hTimeOut.Time)
             Else
-                DirectCast(c("ledtPeriodTime"), LEDTime).Time = Shown(hPeriodTime.Time)
+                DirectCast(c("ledtPeriodTime"), LEDTime).Time = ShownPeriodTime()
             End If
             c("lblTimeout").Visible = hTimeOut.Running
             ShowLight(f, "shpGoalHome", m_GoalHome, "GoalLights")
@@ -344,7 +344,7 @@ Public Class frmScoreboard
                     Dim Time As LEDTime = DirectCast(c("ledtPenaltyTime" & Side & Place), LEDTime)
                     If Place <= List.Count Then
                         Player.Value = List(Place - 1).Player
-                        Time.Time = Shown(List(Place - 1).Time)
+                        Time.Time = AsShown(List(Place - 1).Time)
                     Else
                         Player.Text = ""
                         Time.Text = ""
@@ -360,11 +360,15 @@ Public Class frmScoreboard
     End Sub
 
     ''' <summary>
-    ''' A time as the displays show it: whole seconds, rounded up, so a clock counting down shows
-    ''' 0:00 only when it has run out.
+    ''' A time as the displays show it: whole seconds, rounded up where it counts down, so such a
+    ''' clock shows 0:00 only when it has run out.
     ''' </summary>
-    Private Shared Function Shown(ByVal Time As TimeSpan) As TimeSpan
-        Return TimeSpan.FromSeconds(Math.Ceiling(Time.TotalSeconds))
+    Private Shared Function AsShown(ByVal Time As TimeSpan, Optional ByVal CountsUp As Boolean = False) As TimeSpan
+        Return TimeSpan.FromSeconds(If(CountsUp, Math.Floor(Time.TotalSeconds), Math.Ceiling(Time.TotalSeconds)))
+    End Function
+
+    Private Function ShownPeriodTime() As TimeSpan
+        Return AsShown(hPeriodTime.Time, hPeriodTime.CountDirection = TimeKeeper.CountDirectionEnum.Up)
     End Function
 
     Private Shared Sub ShowLight(ByVal Display As Form, ByVal Name As String, ByVal Lit As Boolean, ByVal ColorName As String)
@@ -381,7 +385,7 @@ Public Class frmScoreboard
             Grid.Rows.Add()
         Loop
         For i As Integer = 0 To List.Count - 1
-            Dim Time As TimeSpan = Shown(List(i).Time)
+            Dim Time As TimeSpan = AsShown(List(i).Time)
             Dim Cells() As String = {CStr(List(i).Player), CInt(Math.Floor(Time.TotalMinutes)) & ":" & Time.Seconds.ToString("00")}
             For Col As Integer = 0 To 1
                 If Not Cells(Col).Equals(Grid.Rows(i).Cells(Col).Value) Then Grid.Rows(i).Cells(Col).Value = Cells(Col)
@@ -719,12 +723,12 @@ Public Class frmScoreboard
             Case "lednShotsOnGoalHome" : Return m_ShotsHome
             Case "lednShotsOnGoalVisitor" : Return m_ShotsVisitor
             Case "lednPeriod" : Return m_Period
-            Case "ledtPeriodTime" : Return CLng(Shown(hPeriodTime.Time).TotalSeconds)
+            Case "ledtPeriodTime" : Return CLng(ShownPeriodTime().TotalSeconds)
         End Select
         Dim List As List(Of Penalty) = Penalties(Name.Contains("Home"))
         Dim Place As Integer = CInt(Name.Substring(Name.Length - 1)) - 1
         If Place >= List.Count Then Return 0
-        If Name.StartsWith("ledt") Then Return CLng(Shown(List(Place).Time).TotalSeconds)
+        If Name.StartsWith("ledt") Then Return CLng(AsShown(List(Place).Time).TotalSeconds)
         Return List(Place).Player
     End Function
 

@@ -5,7 +5,7 @@ Imports System.Threading
 
 ''' <summary>
 ''' Runs test code on one thread, the one that makes the forms, as the program does, and answers
-''' the message boxes that the program shows.
+''' the message boxes and dialogs that the program shows.
 ''' </summary>
 Friend Module UI
 
@@ -67,24 +67,34 @@ Friend Module UI
     End Sub
 
     ''' <summary>
-    ''' Clicks the button with the given text on the next message box that opens, and returns a
-    ''' function that gives the text that box showed.
+    ''' Runs the action on the next modal window (a message box or a dialog) that opens, while
+    ''' the code that opened it waits.
     ''' </summary>
-    Friend Function Answer(ByVal ButtonText As String) As Func(Of String)
-        Dim Shown As String = Nothing
+    Friend Sub OnDialog(ByVal Act As Action(Of Form))
         Dim Timer As New Windows.Forms.Timer With {.Interval = 50}
         AddHandler Timer.Tick, Sub()
                                    For Each f As Form In Application.OpenForms
-                                       Dim b As Button = FindButton(f, ButtonText)
-                                       If f.Modal AndAlso b IsNot Nothing Then
+                                       If f.Modal AndAlso f.Visible Then
                                            Timer.Stop()
-                                           Shown = String.Join(" ", AllText(f))
-                                           b.PerformClick()
+                                           Act(f)
                                            Exit For
                                        End If
                                    Next
                                End Sub
         Timer.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Clicks the button with the given text on the next message box that opens, and returns a
+    ''' function that gives the text that box showed.
+    ''' </summary>
+    Friend Function Answer(ByVal ButtonText As String) As Func(Of String)
+        Dim Shown As String = Nothing
+        OnDialog(Sub(f)
+                     ' Mono's message box draws its text itself and keeps it in this field.
+                     Shown = f.Text & " " & CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)?.GetValue(f))
+                     FindButton(f, ButtonText).PerformClick()
+                 End Sub)
         Return Function() Shown
     End Function
 
@@ -97,13 +107,32 @@ Friend Module UI
         Return Nothing
     End Function
 
-    Private Iterator Function AllText(ByVal Parent As Control) As IEnumerable(Of String)
-        Yield Parent.Text
-        For Each c As Control In Parent.Controls
-            For Each t As String In AllText(c)
-                Yield t
-            Next
-        Next
+    ''' <summary>
+    ''' The running scoreboard as the program has it (its default instance), shown, and the
+    ''' control screen opened directly beside it where asked: the licence check lets the program
+    ''' itself never open it.
+    ''' </summary>
+    Friend Function Board(Optional ByVal WithControlScreen As Boolean = False) As frmScoreboard
+        Dim b As frmScoreboard = Global.Hockey_Scoreboard_Pro.My.MyProject.Forms.frmScoreboard
+        b.Show()
+        If WithControlScreen Then Global.Hockey_Scoreboard_Pro.My.MyProject.Forms.frmController.Show()
+        ' The scoreboard brings a newly opened control screen up to date on its next tick.
+        Pump(300)
+        Return b
     End Function
+
+    ''' <summary>The control screen opened by Board(True).</summary>
+    Friend Function Controller() As frmController
+        Return Global.Hockey_Scoreboard_Pro.My.MyProject.Forms.frmController
+    End Function
+
+    ''' <summary>
+    ''' Closes both windows without asking, so the next test starts a new game on new windows.
+    ''' </summary>
+    Friend Sub CloseAll()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+    End Sub
 
 End Module

@@ -107,7 +107,7 @@ Namespace Global.GALRARIX.LED
         ''' </summary>
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
             Dim Layout As String = Template()
-            Dim Shown As String = Text.PadRight(Layout.Length)
+            Dim Shown As String = Text.PadLeft(Layout.Length)
             Dim Separators As Integer = Layout.Count(Function(c) c = ":"c)
             Dim DigitWidth As Single = (Width - 2 * PaddingHoriz - Separators * SeparatorWidth() - (Layout.Length - 1) * Spacing) / (Layout.Length - Separators)
             Dim Place As New RectangleF(PaddingHoriz, PaddingVertical, 0, Height - 2 * PaddingVertical)

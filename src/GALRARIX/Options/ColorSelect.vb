@@ -8,7 +8,7 @@ Namespace Global.GALRARIX.Options
 
         Private ReadOnly Caption As New Label With {.AutoSize = True}
         Private ReadOnly Swatch As New Panel With {.BorderStyle = BorderStyle.FixedSingle, .Bounds = New Rectangle(0, 17, 21, 21)}
-        Private WithEvents ChangeButton As New Button With {.Bounds = New Rectangle(25, 16, 60, 23), .UseVisualStyleBackColor = True}
+        Private WithEvents ChangeButton As New Button With {.Bounds = New Rectangle(25, 16, 60, 23)}
         Private m_SelectedColor As Color = Color.Empty
 
         ''' <summary>

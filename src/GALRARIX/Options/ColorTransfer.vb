@@ -1,33 +1,25 @@
 Namespace Global.GALRARIX.Options
 
     ''' <summary>
-    ''' Keeps a set of ColorSelect controls and the colour options of a store in step.
+    ''' Keeps ColorSelect controls and the colour options of a store in step: a load shows option
+    ''' Prefix &amp; OptionName in each registered control, and a colour picked in one is stored
+    ''' under the prefix of the last load.
     ''' </summary>
     Public Class ColorTransfer
 
         Private ReadOnly Store As OptionStore
         Private ReadOnly OptionNames As New Dictionary(Of ColorSelect, String)
-        ''' <summary>
-        ''' The prefix of the last load, under which a colour picked in a control is stored.
-        ''' </summary>
         Private Prefix As String = ""
 
         Public Sub New(ByVal Store As OptionStore)
             Me.Store = Store
         End Sub
 
-        ''' <summary>
-        ''' Registers a control for the option Prefix &amp; OptionName; a colour picked in it is
-        ''' written to the store from then on.
-        ''' </summary>
         Public Sub AddColorSelect(ByVal Control As ColorSelect, ByVal OptionName As String)
             OptionNames.Add(Control, OptionName)
             AddHandler Control.SelectedColorChanged, AddressOf Control_SelectedColorChanged
         End Sub
 
-        ''' <summary>
-        ''' Shows the stored colour in every registered control.
-        ''' </summary>
         Public Sub LoadFromStore(ByVal Prefix As String)
             Me.Prefix = Prefix
             For Each Pair As KeyValuePair(Of ColorSelect, String) In OptionNames
@@ -35,9 +27,6 @@ Namespace Global.GALRARIX.Options
             Next
         End Sub
 
-        ''' <summary>
-        ''' Sets every registered control and its option back to the default colour.
-        ''' </summary>
         Public Sub LoadFromDefaults(ByVal Prefix As String)
             Me.Prefix = Prefix
             For Each Pair As KeyValuePair(Of ColorSelect, String) In OptionNames

@@ -21,7 +21,7 @@ Namespace Global.GALRARIX.Options
         End Class
 
         Private ReadOnly Caption As New Label With {.TextAlign = ContentAlignment.MiddleLeft}
-        Private ReadOnly Box As New KeyBox With {.ReadOnly = True, .BackColor = SystemColors.Window, .Cursor = Cursors.Hand}
+        Private ReadOnly Box As New KeyBox With {.ReadOnly = True, .BackColor = SystemColors.Window}
         Private m_KeyCode As Keys = Keys.None
 
         ''' <summary>
@@ -50,9 +50,6 @@ Namespace Global.GALRARIX.Options
             End Set
         End Property
 
-        ''' <summary>
-        ''' What the key does, in words.
-        ''' </summary>
         Public Property KeyName As String
 
         Public Property KeyCode As Keys
@@ -67,9 +64,6 @@ Namespace Global.GALRARIX.Options
             End Set
         End Property
 
-        ''' <summary>
-        ''' The colour of the box while it waits for a key.
-        ''' </summary>
         Public Property BackColorActive As Color = Color.Yellow
 
         Public Property LabelWidth As Long

@@ -1,33 +1,25 @@
 Namespace Global.GALRARIX.Options
 
     ''' <summary>
-    ''' Keeps a set of KeySelect controls and the key options of a store in step.
+    ''' Keeps KeySelect controls and the key options of a store in step: a load shows option
+    ''' Prefix &amp; OptionName in each registered control, and a key picked in one is stored
+    ''' under the prefix of the last load.
     ''' </summary>
     Public Class KeyTransfer
 
         Private ReadOnly Store As OptionStore
         Private ReadOnly OptionNames As New Dictionary(Of KeySelect, String)
-        ''' <summary>
-        ''' The prefix of the last load, under which a key picked in a control is stored.
-        ''' </summary>
         Private Prefix As String = ""
 
         Public Sub New(ByVal Store As OptionStore)
             Me.Store = Store
         End Sub
 
-        ''' <summary>
-        ''' Registers a control for the option Prefix &amp; OptionName; a key picked in it is
-        ''' written to the store from then on.
-        ''' </summary>
         Public Sub AddKeySelect(ByVal Control As KeySelect, ByVal OptionName As String)
             OptionNames.Add(Control, OptionName)
             AddHandler Control.KeyCodeChanged, AddressOf Control_KeyCodeChanged
         End Sub
 
-        ''' <summary>
-        ''' Shows the stored key in every registered control.
-        ''' </summary>
         Public Sub LoadFromStore(ByVal Prefix As String)
             Me.Prefix = Prefix
             For Each Pair As KeyValuePair(Of KeySelect, String) In OptionNames
@@ -35,9 +27,6 @@ Namespace Global.GALRARIX.Options
             Next
         End Sub
 
-        ''' <summary>
-        ''' Sets every registered control and its option back to the default key.
-        ''' </summary>
         Public Sub LoadFromDefaults(ByVal Prefix As String)
             Me.Prefix = Prefix
             For Each Pair As KeyValuePair(Of KeySelect, String) In OptionNames

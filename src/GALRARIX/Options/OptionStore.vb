@@ -27,9 +27,6 @@ Namespace Global.GALRARIX.Options
             Public Value As Object
         End Class
 
-        ''' <summary>
-        ''' Keyed by kind and name, e.g. "Color.Scores", which is also the registry value name.
-        ''' </summary>
         Private ReadOnly Entries As New Dictionary(Of String, OptionEntry)
 
         Private Shared Function EntryName(ByVal Kind As OptionKind, ByVal Name As String) As String
@@ -59,9 +56,6 @@ Namespace Global.GALRARIX.Options
             End Set
         End Property
 
-        ''' <summary>
-        ''' The path of a picture file, "" for none.
-        ''' </summary>
         Public Property Picture(ByVal Name As String) As String
             Get
                 Return Entry(OptionKind.Picture, Name).Value
@@ -71,9 +65,6 @@ Namespace Global.GALRARIX.Options
             End Set
         End Property
 
-        ''' <summary>
-        ''' The path of a sound file, "" for none.
-        ''' </summary>
         Public Property Sound(ByVal Name As String) As String
             Get
                 Return Entry(OptionKind.Sound, Name).Value
@@ -178,35 +169,36 @@ Namespace Global.GALRARIX.Options
             End Using
         End Sub
 
+        Private Shared ReadOnly Invariant As Globalization.CultureInfo = Globalization.CultureInfo.InvariantCulture
+
         ''' <summary>
-        ''' The invariant text a value is saved as: enums and colours as numbers (a colour as its
-        ''' ARGB), times as d.hh:mm:ss.
+        ''' The invariant text a value is saved as: times as d.hh:mm:ss, colours as their ARGB,
+        ''' enums as numbers.
         ''' </summary>
         Private Shared Function ToText(ByVal Kind As OptionKind, ByVal Value As Object) As String
             Select Case Kind
                 Case OptionKind.Time
                     Return CType(Value, TimeSpan).ToString()
                 Case OptionKind.Color
-                    Return CType(Value, Color).ToArgb().ToString(Globalization.CultureInfo.InvariantCulture)
+                    Return CType(Value, Color).ToArgb().ToString(Invariant)
                 Case OptionKind.ClockDirection, OptionKind.DigitType, OptionKind.Key
-                    Return Convert.ToInt32(Value).ToString(Globalization.CultureInfo.InvariantCulture)
+                    Return Convert.ToInt32(Value).ToString(Invariant)
                 Case Else
                     Return Value
             End Select
         End Function
 
+        ''' <summary>
+        ''' An enum comes back as its number; the typed properties turn it into the enum.
+        ''' </summary>
         Private Shared Function FromText(ByVal Kind As OptionKind, ByVal Text As String) As Object
             Select Case Kind
                 Case OptionKind.Time
-                    Return TimeSpan.Parse(Text, Globalization.CultureInfo.InvariantCulture)
+                    Return TimeSpan.Parse(Text, Invariant)
                 Case OptionKind.Color
-                    Return Drawing.Color.FromArgb(Integer.Parse(Text, Globalization.CultureInfo.InvariantCulture))
-                Case OptionKind.ClockDirection
-                    Return CType(Integer.Parse(Text, Globalization.CultureInfo.InvariantCulture), GALRARIX.Timing.TimeKeeper.CountDirectionEnum)
-                Case OptionKind.DigitType
-                    Return CType(Integer.Parse(Text, Globalization.CultureInfo.InvariantCulture), GALRARIX.LED.LEDTypeEnum)
-                Case OptionKind.Key
-                    Return CType(Integer.Parse(Text, Globalization.CultureInfo.InvariantCulture), Keys)
+                    Return Drawing.Color.FromArgb(Integer.Parse(Text, Invariant))
+                Case OptionKind.ClockDirection, OptionKind.DigitType, OptionKind.Key
+                    Return Integer.Parse(Text, Invariant)
                 Case Else
                     Return Text
             End Select

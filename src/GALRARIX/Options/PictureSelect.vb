@@ -8,8 +8,8 @@ Namespace Global.GALRARIX.Options
 
         Private ReadOnly Caption As New Label With {.AutoSize = True}
         Private ReadOnly Preview As New PictureBox With {.Top = 16, .BorderStyle = BorderStyle.FixedSingle, .SizeMode = PictureBoxSizeMode.Zoom}
-        Private WithEvents ChangeButton As New Button With {.Top = 16, .Size = New Size(60, 23), .UseVisualStyleBackColor = True}
-        Private WithEvents ClearButton As New Button With {.Top = 45, .Size = New Size(60, 23), .UseVisualStyleBackColor = True}
+        Private WithEvents ChangeButton As New Button With {.Top = 16, .Size = New Size(60, 23)}
+        Private WithEvents ClearButton As New Button With {.Top = 45, .Size = New Size(60, 23)}
         Private m_Picture As String = ""
 
         ''' <summary>
@@ -52,9 +52,6 @@ Namespace Global.GALRARIX.Options
             End Set
         End Property
 
-        ''' <summary>
-        ''' The size of the preview; the buttons stand to its right.
-        ''' </summary>
         Public Property PictureSize As Size
             Get
                 Return Preview.Size
@@ -90,7 +87,7 @@ Namespace Global.GALRARIX.Options
         End Property
 
         Private Sub ChangeButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ChangeButton.Click
-            Using Dialog As New OpenFileDialog With {.Filter = "Image files|*.bmp;*.gif;*.jpg;*.jpeg;*.png|All files|*.*"}
+            Using Dialog As New OpenFileDialog With {.Filter = "Image files|*.bmp;*.gif;*.jpg;*.jpeg;*.png"}
                 If Dialog.ShowDialog(Me) = DialogResult.OK Then Picture = Dialog.FileName
             End Using
         End Sub

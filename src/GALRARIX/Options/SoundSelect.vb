@@ -9,9 +9,9 @@ Namespace Global.GALRARIX.Options
 
         Private ReadOnly Caption As New Label With {.AutoSize = True}
         Private ReadOnly FileName As New Label With {.Top = 16, .Height = 23, .BorderStyle = BorderStyle.Fixed3D, .TextAlign = ContentAlignment.MiddleLeft, .AutoEllipsis = True}
-        Private WithEvents ChangeButton As New Button With {.Top = 16, .Size = New Size(75, 23), .UseVisualStyleBackColor = True}
-        Private WithEvents ClearButton As New Button With {.Top = 16, .Size = New Size(75, 23), .UseVisualStyleBackColor = True}
-        Private WithEvents DefaultButton As New Button With {.Top = 16, .Size = New Size(75, 23), .UseVisualStyleBackColor = True}
+        Private WithEvents ChangeButton As New Button With {.Top = 16, .Size = New Size(75, 23)}
+        Private WithEvents ClearButton As New Button With {.Top = 16, .Size = New Size(75, 23)}
+        Private WithEvents DefaultButton As New Button With {.Top = 16, .Size = New Size(75, 23)}
         Private m_Sound As String = ""
 
         ''' <summary>
@@ -68,9 +68,6 @@ Namespace Global.GALRARIX.Options
             End Set
         End Property
 
-        ''' <summary>
-        ''' The width of the file name; the buttons follow it.
-        ''' </summary>
         Public Property FileNameWidth As Long
             Get
                 Return FileName.Width

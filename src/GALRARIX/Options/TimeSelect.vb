@@ -7,14 +7,10 @@ Namespace Global.GALRARIX.Options
     Public Class TimeSelect
         Inherits UserControl
 
-        Private Const Gap As Integer = 5
         Private Shared ReadOnly PartSeconds() As Integer = {3600, 60, 1}
         Private ReadOnly Caption As New Label With {.TextAlign = ContentAlignment.MiddleLeft}
-        ''' <summary>
-        ''' Hours, minutes and seconds, in that order.
-        ''' </summary>
         Private ReadOnly Parts() As NumericUpDown = {New NumericUpDown, New NumericUpDown, New NumericUpDown}
-        Private m_Time As TimeSpan = TimeSpan.Zero
+        Private m_Time As TimeSpan
         Private Setting As Boolean
 
         ''' <summary>
@@ -106,9 +102,6 @@ Namespace Global.GALRARIX.Options
             End Set
         End Property
 
-        ''' <summary>
-        ''' The largest number of hours; 0 hides the hours box.
-        ''' </summary>
         Public Property MaxHours As Long
             Get
                 Return Parts(0).Maximum
@@ -119,9 +112,6 @@ Namespace Global.GALRARIX.Options
             End Set
         End Property
 
-        ''' <summary>
-        ''' The largest number of minutes; 0 hides the minutes box.
-        ''' </summary>
         Public Property MaxMinutes As Long
             Get
                 Return Parts(1).Maximum
@@ -132,9 +122,6 @@ Namespace Global.GALRARIX.Options
             End Set
         End Property
 
-        ''' <summary>
-        ''' The largest number of seconds; 0 hides the seconds box.
-        ''' </summary>
         Public Property MaxSeconds As Long
             Get
                 Return Parts(2).Maximum
@@ -171,7 +158,7 @@ Namespace Global.GALRARIX.Options
             For Each Part As NumericUpDown In Parts
                 Part.Visible = Part.Maximum > 0
                 Part.Left = x
-                If Part.Maximum > 0 Then x += Part.Width + Gap
+                If Part.Maximum > 0 Then x += Part.Width + 5
             Next
             Caption.Height = Parts(0).Height
         End Sub

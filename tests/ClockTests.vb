@@ -1,0 +1,167 @@
+''' <summary>
+''' The period clock, the timeout and the time of day, through the control screen, and the rules
+''' of the TimeKeeper that they rest on.
+''' </summary>
+Public Class ClockTests
+
+    ''' <summary>Whether a sound played since the last call.</summary>
+    Private Shared Function SoundPlayed() As Boolean
+        Dim Output As New IO.FileInfo("/tmp/hockey-scoreboard-pro-sound.raw")
+        SoundPlayed = Output.Exists
+        Output.Delete()
+    End Function
+
+    <Fact>
+    Public Sub PeriodClockCountsDownOnBothWindowsStopsAndResets()
+        UI.Run(Sub()
+                   Try
+                       Dim b = UI.Board(True)
+                       Dim c = UI.Controller()
+                       Assert.Equal(New TimeSpan(0, 20, 0), c.ledtPeriodTime.Time)
+                       c.btnStartStopPeriodClock.PerformClick()
+                       UI.Pump(1300)
+                       c.btnStartStopPeriodClock.PerformClick()
+                       Dim Stopped As TimeSpan = b.hPeriodTime.Time
+                       Assert.InRange(Stopped, New TimeSpan(0, 19, 58), New TimeSpan(0, 19, 59))
+                       Assert.Equal(New TimeSpan(0, 19, 59), c.ledtPeriodTime.Time)
+                       UI.Pump(300)
+                       Assert.Equal(Stopped, b.hPeriodTime.Time)
+                       c.btnResetClock.PerformClick()
+                       Assert.Equal(New TimeSpan(0, 20, 0), b.ledtPeriodTime.Time)
+                       Assert.False(b.hPeriodTime.Running)
+                   Finally
+                       UI.CloseAll()
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SetPutsTheSelectorsTimeOnTheClockAndTheEndPlaysItsSound()
+        UI.Run(Sub()
+                   Try
+                       Dim b = UI.Board(True)
+                       Dim c = UI.Controller()
+                       c.tsPeriodTime.Time = New TimeSpan(0, 0, 1)
+                       c.btnSetTime.PerformClick()
+                       Assert.Equal(New TimeSpan(0, 0, 1), b.ledtPeriodTime.Time)
+                       SoundPlayed()
+                       c.btnStartStopAllClocks.PerformClick()
+                       UI.Pump(1500)
+                       Assert.False(b.hPeriodTime.Running)
+                       Assert.Equal(TimeSpan.Zero, c.ledtPeriodTime.Time)
+                       Assert.True(SoundPlayed())
+                   Finally
+                       UI.CloseAll()
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ClockCountsUpAfterChoosingUpInOptions()
+        Dim Saved As New GALRARIX.Options.OptionStore
+        Saved.Copy(SBOptions)
+        UI.Run(Sub()
+                   Try
+                       Dim b = UI.Board()
+                       UI.OnDialog(Sub(f)
+                                       ' The user picks Up in the clock direction's list.
+                                       Dim Box = DirectCast(f, frmOptions).dirClockDirection.Controls.OfType(Of ComboBox)().Single()
+                                       Box.SelectedIndex = TimeKeeper.CountDirectionEnum.Up
+                                       UI.Raise(Box, "OnSelectionChangeCommitted", EventArgs.Empty)
+                                       DirectCast(f, frmOptions).btnOk.PerformClick()
+                                   End Sub)
+                       b.btnOptions.PerformClick()
+                       Assert.Equal(TimeSpan.Zero, b.ledtPeriodTime.Time)
+                       b.AllClocksStartStop()
+                       UI.Pump(1100)
+                       Assert.Equal(New TimeSpan(0, 0, 1), b.ledtPeriodTime.Time)
+                   Finally
+                       UI.CloseAll()
+                       SBOptions.Copy(Saved)
+                       SBOptions.SaveToRegistry(AppName)
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TimeoutCountsDownShowsToAndEndsWithItsSound()
+        UI.Run(Sub()
+                   Try
+                       Dim b = UI.Board(True)
+                       Dim c = UI.Controller()
+                       c.btnTimeOut.PerformClick()
+                       Assert.True(b.lblTimeout.Visible AndAlso c.lblTimeout.Visible)
+                       Assert.Equal(SBOptions.Time("TimeOutLength"), b.ledtPeriodTime.Time)
+                       ' Timeout pressed during a timeout ends it.
+                       c.btnTimeOut.PerformClick()
+                       Assert.False(c.lblTimeout.Visible)
+                       Assert.Equal(New TimeSpan(0, 20, 0), c.ledtPeriodTime.Time)
+                       b.hTimeOut.Length = New TimeSpan(0, 0, 1)
+                       SoundPlayed()
+                       c.btnTimeOut.PerformClick()
+                       UI.Pump(1500)
+                       Assert.False(b.lblTimeout.Visible)
+                       Assert.Equal(New TimeSpan(0, 20, 0), b.ledtPeriodTime.Time)
+                       Assert.True(SoundPlayed())
+                   Finally
+                       UI.CloseAll()
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GameClockSwitchShowsTheTimeOfDayAndBack()
+        UI.Run(Sub()
+                   Try
+                       Dim b = UI.Board(True)
+                       Dim c = UI.Controller()
+                       b.hPeriodTime.Start()
+                       c.btnGameClock.PerformClick()
+                       Assert.Equal(Now.ToString("H:mm"), c.ledtPeriodTime.Text)
+                       Assert.True(b.hPeriodTime.Running)
+                       c.btnGameClock.PerformClick()
+                       Assert.InRange(b.ledtPeriodTime.Time, New TimeSpan(0, 19, 59), New TimeSpan(0, 20, 0))
+                   Finally
+                       UI.CloseAll()
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TimeKeeperEndsDirectionsAndStartStop()
+        Dim Down As New TimeKeeper With {.CountDirection = TimeKeeper.CountDirectionEnum.Down, .Length = New TimeSpan(0, 0, 1)}
+        Down.Reset()
+        Down.Start()
+        Threading.Thread.Sleep(1200)
+        ' Counting down it ends at zero, never below, and at its end it does not start again.
+        Assert.True(Down.AtEnd)
+        Assert.Equal(TimeSpan.Zero, Down.Time)
+        Down.Stop()
+        Down.Start()
+        Assert.False(Down.Running)
+
+        Dim Up As New TimeKeeper With {.CountDirection = TimeKeeper.CountDirectionEnum.Up, .Length = New TimeSpan(0, 0, 1)}
+        Up.Reset()
+        Assert.Equal(TimeSpan.Zero, Up.Time)
+        Up.Start()
+        Threading.Thread.Sleep(300)
+        Up.Stop()
+        Dim Stopped As TimeSpan = Up.Time
+        Assert.InRange(Stopped.TotalMilliseconds, 250, 600)
+        Threading.Thread.Sleep(200)
+        Assert.Equal(Stopped, Up.Time)
+        ' Setting the time while running keeps it running; counting up it ends at the length.
+        Up.Start()
+        Up.Time = New TimeSpan(0, 0, 0, 0, 900)
+        Assert.True(Up.Running)
+        Threading.Thread.Sleep(300)
+        Assert.True(Up.AtEnd)
+        Assert.Equal(Up.Length, Up.Time)
+
+        ' With no length, counting up never ends.
+        Dim Endless As New TimeKeeper With {.CountDirection = TimeKeeper.CountDirectionEnum.Up}
+        Endless.Time = New TimeSpan(5, 0, 0)
+        Assert.False(Endless.AtEnd)
+    End Sub
+
+End Class
