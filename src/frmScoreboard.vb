@@ -563,8 +563,11 @@ Public Class frmScoreboard
         m_PenaltyClockSeen += Passed
         For Each List As List(Of Penalty) In {PenaltiesHome, PenaltiesVisitor}
             For Place As Integer = Math.Min(2, List.Count) - 1 To 0 Step -1
-                List(Place).Time -= Passed
-                If List(Place).Time <= TimeSpan.Zero Then List.RemoveAt(Place)
+                ' A penalty entered without its time yet (0:00) waits for it.
+                If List(Place).Time > TimeSpan.Zero Then
+                    List(Place).Time -= Passed
+                    If List(Place).Time <= TimeSpan.Zero Then List.RemoveAt(Place)
+                End If
             Next
         Next
     End Sub

@@ -149,17 +149,14 @@ Public Class CommonTests
     End Sub
 
     <Fact>
-    Public Sub ScaleShapesScalesOnlyTheSpecifiedParts()
+    Public Sub AutoScalingScalesTheShapesWithTheControls()
         UI.Run(Sub()
-                   Using Container As New Microsoft.VisualBasic.PowerPacks.ShapeContainer
-                       Dim Shape As New Microsoft.VisualBasic.PowerPacks.RectangleShape With {.Location = New Point(10, 20), .Size = New Size(30, 41)}
-                       Container.Shapes.AddRange({Shape})
-                       GALRARIX.Common.CommonFunctions.ScaleShapes(Container, New SizeF(2, 0.5), BoundsSpecified.Location)
-                       Assert.Equal(New Point(20, 10), Shape.Location)
-                       Assert.Equal(New Size(30, 41), Shape.Size)
-                       GALRARIX.Common.CommonFunctions.ScaleShapes(Container, New SizeF(2, 0.5), BoundsSpecified.Size)
-                       Assert.Equal(New Point(20, 10), Shape.Location)
-                       Assert.Equal(New Size(60, 20), Shape.Size)
+                   Using c As New frmController
+                       ' Windows Forms scales the designer's layout to the fonts here; the goal
+                       ' light must move and grow with the GOAL label beside it (532 and 640 at design).
+                       Dim Factor As Double = c.lblGoalVisitor.Left / 532
+                       Assert.InRange(c.shpGoalVisitor.Location.X, CInt(640 * Factor) - 1, CInt(640 * Factor) + 1)
+                       Assert.InRange(c.shpGoalVisitor.Size.Width, CInt(50 * Factor) - 1, CInt(50 * Factor) + 1)
                    End Using
                End Sub)
     End Sub

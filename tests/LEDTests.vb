@@ -78,7 +78,7 @@ Public Class LEDTests
     End Sub
 
     <Fact>
-    Public Sub ClickingGivesFocusAndRaisesEnter()
+    Public Sub ClickingGivesFocusAndArrowsStayWithTheBoard()
         UI.Run(Sub()
                    Using Owner As New Form
                        Dim Led As New LEDNumber With {.Size = New Size(60, 40)}
@@ -92,6 +92,9 @@ Public Class LEDTests
                        UI.Pump()
                        Assert.True(Led.Focused)
                        Assert.True(Entered)
+                       ' With a display focused, the arrows still reach the boards' number entry.
+                       Dim IsInputKey = GetType(Control).GetMethod("IsInputKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                       Assert.True(CBool(IsInputKey.Invoke(Led, {Keys.Right})) AndAlso CBool(IsInputKey.Invoke(Led, {Keys.Up})))
                    End Using
                End Sub)
     End Sub

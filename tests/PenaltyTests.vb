@@ -128,14 +128,18 @@ Public Class PenaltyTests
         UI.Run(Sub()
                    Try
                        Dim b = UI.Board()
+                       b.PenaltyClockStartStop()
                        b.MyHighlight.SelectedElement(b.lednPenaltyPlayerHome1)
                        UI.Press(b, Keys.D2)
                        UI.Press(b, Keys.D3)
+                       ' Entered without its time yet, the running penalty clock leaves it waiting.
+                       UI.Pump(300)
+                       Assert.Equal("23 0:00", Shown(b, "Home", 1))
                        b.MyHighlight.SelectedElement(b.ledtPenaltyTimeHome1)
                        For Each Key As Keys In {Keys.D2, Keys.D0, Keys.D0}
                            UI.Press(b, Key)
                        Next
-                       Assert.Equal("23 2:00", Shown(b, "Home", 1))
+                       Assert.InRange(b.PenaltiesHome(0).Time.TotalSeconds, 119, 120)
                        Assert.Equal(1, b.PenaltiesHome.Count)
                    Finally
                        UI.CloseAll()

@@ -96,6 +96,18 @@ Namespace Global.GALRARIX.LED
         Protected Overridable Sub DrawSeparator(ByVal G As Graphics, ByVal Place As RectangleF)
         End Sub
 
+        ''' <summary>
+        ''' The boards use the arrow keys to change and move the selected number, so they do not
+        ''' move the focus away from a display.
+        ''' </summary>
+        Protected Overrides Function IsInputKey(ByVal KeyData As Keys) As Boolean
+            Select Case KeyData
+                Case Keys.Left, Keys.Right, Keys.Up, Keys.Down
+                    Return True
+            End Select
+            Return MyBase.IsInputKey(KeyData)
+        End Function
+
         Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
             MyBase.OnTextChanged(e)
             Invalidate()
