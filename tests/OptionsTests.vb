@@ -23,6 +23,52 @@ Public Class OptionsTests
     End Function
 
     <Fact>
+    Public Sub AfterOkEveryTabsChangeShowsOnBothWindows()
+        WithOptionsRestored(
+            Sub(Before)
+                Dim Logo As String = IO.Path.GetTempFileName()
+                Using Picture As New Bitmap(8, 8)
+                    Picture.Save(Logo, Imaging.ImageFormat.Png)
+                End Using
+                Try
+                    Dim b = UI.Board(True)
+                    Dim c = UI.Controller()
+                    UI.OnDialog(Sub(Dialog)
+                                    Dim f As frmOptions = DirectCast(Dialog, frmOptions)
+                                    f.ksHomeScorePlus1.KeyCode = Keys.Q
+                                    f.csScores.SelectedColor = Color.Blue
+                                    f.udSelectedThickness.Value = 5
+                                    f.tsTeamNameHome.Text = "Eagles"
+                                    f.psTeamLogoHome.Picture = Logo
+                                    f.tsGoal.Text = "Tor"
+                                    f.tsPeriodLength.Time = New TimeSpan(0, 15, 0)
+                                    Dim Digits As ComboBox = f.dsDigitType.Controls.OfType(Of ComboBox).Single()
+                                    Digits.SelectedIndex = GALRARIX.LED.LEDTypeEnum.Font
+                                    UI.Raise(Digits, "OnSelectionChangeCommitted", EventArgs.Empty)
+                                    f.btnOk.PerformClick()
+                                End Sub)
+                    b.btnOptions.PerformClick()
+                    ' The licence refuses the control screen, so OK hides it; it showed the settings before.
+                    For Each Display As Form In {b, c}
+                        Dim e As Control.ControlCollection = Display.Controls
+                        Assert.Equal({"Eagles", "Tor"}, {e("lblTeamNameHome").Text, e("lblGoalHome").Text})
+                        Assert.Equal(Color.Blue.ToArgb(), e("lednScoreHome").ForeColor.ToArgb())
+                        Assert.Equal(GALRARIX.LED.LEDTypeEnum.Font, DirectCast(e("ledtPeriodTime"), GALRARIX.LED.LEDTime).DigitType)
+                        Assert.NotNull(DirectCast(e("picTeamLogoHome"), PictureBox).Image)
+                        Assert.Equal(5L, DirectCast(e("MyHighlight"), GALRARIX.Common.Highlight).Thickness)
+                    Next
+                    Assert.False(c.Visible)
+                    Assert.Equal(New TimeSpan(0, 15, 0), b.ledtPeriodTime.Time)
+                    UI.Press(b, Keys.Q)
+                    Assert.Equal(1L, b.lednScoreHome.Value)
+                Finally
+                    UI.CloseAll()
+                    IO.File.Delete(Logo)
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub OkKeepsAndSavesEveryChange()
         WithOptionsRestored(
             Sub(Before)

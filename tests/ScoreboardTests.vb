@@ -137,6 +137,25 @@ Public Class ScoreboardTests
                            Output.Refresh()
                            Assert.Equal(Stopped, Output.Length)
                        Next
+                       ' A sound chosen in the options is the one played: a tone, where the shipped
+                       ' placeholder is silence.
+                       Dim Tone As String = IO.Path.GetTempFileName()
+                       Using w As New IO.BinaryWriter(IO.File.Create(Tone))
+                           For Each Part As Object In {"RIFF", 36 + 16000, "WAVEfmt ", 16, CShort(1), CShort(1), 8000, 16000, CShort(2), CShort(16), "data", 16000}
+                               If TypeOf Part Is String Then w.Write(CStr(Part).ToCharArray()) Else w.Write(Part)
+                           Next
+                           For i As Integer = 0 To 7999
+                               w.Write(CShort(If(i Mod 20 < 10, 8000, -8000)))
+                           Next
+                       End Using
+                       Dim Saved As String = SBOptions.Sound("Horn")
+                       SBOptions.Sound("Horn") = Tone
+                       Output.Delete()
+                       b.HornStart()
+                       UI.Pump(200)
+                       b.HornStop()
+                       SBOptions.Sound("Horn") = Saved
+                       Assert.Contains(IO.File.ReadAllBytes(Output.FullName).Take(100000), Function(x) x <> 0)
                    Finally
                        UI.CloseAll()
                    End Try
