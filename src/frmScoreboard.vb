@@ -18,6 +18,16 @@ Public Class frmScoreboard
     Private Shared ReadOnly EntryOrder() As String = {"lednScoreHome", "lednShotsOnGoalHome", "lednPenaltyPlayerHome1", "ledtPenaltyTimeHome1", "lednPenaltyPlayerHome2", "ledtPenaltyTimeHome2", "ledtPeriodTime", "lednPeriod", "lednPenaltyPlayerVisitor1", "ledtPenaltyTimeVisitor1", "lednPenaltyPlayerVisitor2", "ledtPenaltyTimeVisitor2", "lednShotsOnGoalVisitor", "lednScoreVisitor"}
 
     ''' <summary>
+    ''' The keys of the options' key page, by option name, with what each does.
+    ''' </summary>
+    Private Shared ReadOnly KeyPage()() As String = {
+        ({"StartStopAllClocks", "Start/stop all clocks"}), ({"StartStopPeriodClock", "Start/stop period clock"}),
+        ({"StartStopPenaltyClock", "Start/stop penalty clock"}), ({"ResetClock", "Reset period clock"}),
+        ({"GameClockSwitch", "Game / clock switch"}), ({"Buzzer", "Buzzer sound (held)"}), ({"Horn", "Horn sound (held)"}),
+        ({"HomeScorePlus1", "Home score +1"}), ({"VisitorScorePlus1", "Visitor score +1"}), ({"PeriodPlus1", "Period +1"}),
+        ({"NewGame", "New game"}), ({"NoGoal", "No goal"}), ({"TimeOut", "Timeout"}), ({"Clear", "Number clear"})}
+
+    ''' <summary>
     ''' A player's penalty and the time left on it.
     ''' </summary>
     Friend Class Penalty
@@ -275,12 +285,7 @@ Public Class frmScoreboard
     Friend Sub ShowHelp()
         Dim Names As New KeysConverter
         Dim Help As New System.Text.StringBuilder
-        For Each Item As String() In {
-                ({"StartStopAllClocks", "Start/stop all clocks"}), ({"StartStopPeriodClock", "Start/stop period clock"}),
-                ({"StartStopPenaltyClock", "Start/stop penalty clock"}), ({"ResetClock", "Reset period clock"}),
-                ({"GameClockSwitch", "Game / clock switch"}), ({"Buzzer", "Buzzer sound (held)"}), ({"Horn", "Horn sound (held)"}),
-                ({"HomeScorePlus1", "Home score +1"}), ({"VisitorScorePlus1", "Visitor score +1"}), ({"PeriodPlus1", "Period +1"}),
-                ({"NewGame", "New game"}), ({"NoGoal", "No goal"}), ({"TimeOut", "Timeout"}), ({"Clear", "Number clear"})}
+        For Each Item As String() In KeyPage
             Help.AppendLine(Item(1) & ": " & Names.ConvertToString(SBOptions.Key(Item(0))))
         Next
         Help.AppendLine("0 - 9: enter a number into the selected element")
@@ -650,6 +655,7 @@ Public Class frmScoreboard
     ''' </summary>
     Friend Sub frmScoreboard_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim Frame As Highlight = DirectCast(DirectCast(sender, Form).Controls("MyHighlight"), Highlight)
+        e.SuppressKeyPress = OnKeyPage(e.KeyCode)
         Select Case e.KeyCode
             Case SBOptions.Key("StartStopAllClocks") : AllClocksStartStop()
             Case SBOptions.Key("StartStopPeriodClock") : PeriodClockStartStop()
@@ -678,11 +684,20 @@ Public Class frmScoreboard
 
     ''' <summary>Buzzer and horn sound as long as their key is held.</summary>
     Friend Sub frmScoreboard_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+        e.Handled = OnKeyPage(e.KeyCode)
         Select Case e.KeyCode
             Case SBOptions.Key("Buzzer") : BuzzerStop()
             Case SBOptions.Key("Horn") : HornStop()
         End Select
     End Sub
+
+    ''' <summary>
+    ''' True for a key of the key page: such a key is the boards' alone, and a button that has the
+    ''' focus does not take it too.
+    ''' </summary>
+    Private Shared Function OnKeyPage(ByVal Key As Keys) As Boolean
+        Return KeyPage.Any(Function(Item) SBOptions.Key(Item(0)) = Key)
+    End Function
 
     Private Sub MoveSelection(ByVal Frame As Highlight, ByVal [Step] As Integer)
         Dim Place As Integer = If(Frame.SelectedControl Is Nothing, If([Step] > 0, -1, 0), Array.IndexOf(EntryOrder, Frame.SelectedControl.Name))

@@ -107,6 +107,14 @@ Public Class ScoreboardTests
                        UI.Answer("No")
                        UI.Press(b, SBOptions.Key("NewGame"))
                        Assert.Equal(1L, Number(b, "lednScoreHome"))
+                       ' A key of the key page is the boards' alone, so a focused button does not click
+                       ' too; a digit still reaches the control screen's player box.
+                       Dim Space As New KeyEventArgs(SBOptions.Key("StartStopAllClocks"))
+                       Dim Digit As New KeyEventArgs(Keys.D5)
+                       b.frmScoreboard_KeyDown(b, Space)
+                       b.frmScoreboard_KeyDown(b, Digit)
+                       Assert.True(Space.SuppressKeyPress)
+                       Assert.False(Digit.SuppressKeyPress)
                        ' F11 makes the scoreboard full screen.
                        UI.Press(b, Keys.F11)
                        Assert.Equal(FormBorderStyle.None, b.FormBorderStyle)
