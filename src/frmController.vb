@@ -116,6 +116,8 @@ Partial Friend Class frmController
                 ' behave the same on both forms. KeyPreview is on, so this form sees keys before
                 ' the focused control does.
                 frmScoreboard.frmScoreboard_KeyDown(sender, e)
+                ' A key typed into a text box or time field still edits it there.
+                If ActiveControlIsInputField() Then e.SuppressKeyPress = False
 
         End Select
 
@@ -286,6 +288,8 @@ Partial Friend Class frmController
     Const cNoPenaltyEdit As Integer = -2
     Dim m_PenaltyEditHome As Boolean
     Dim m_PenaltyEditPlace As Integer = cNoPenaltyEdit
+    ''' <summary>The penalty that Edit Selected loaded, found again by Save wherever it stands then.</summary>
+    Dim m_PenaltyEdited As frmScoreboard.Penalty
 
     Private Sub btnPenaltyEditSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPenaltyEditSave.Click
         If m_PenaltyEditPlace = cNoPenaltyEdit Then Exit Sub
@@ -294,6 +298,8 @@ Partial Friend Class frmController
             MsgBox("The player must be a number from 0 to 99.", MsgBoxStyle.Exclamation, "Penalty")
             Exit Sub
         End If
+        ' A penalty ahead may have run out meanwhile; one that ran out itself is saved as new (-1).
+        If m_PenaltyEditPlace >= 0 Then m_PenaltyEditPlace = frmScoreboard.Penalties(m_PenaltyEditHome).IndexOf(m_PenaltyEdited)
         frmScoreboard.PenaltySave(m_PenaltyEditHome, m_PenaltyEditPlace, Player, tsPenaltyEditTime.Time)
         m_PenaltyEditPlace = cNoPenaltyEdit
     End Sub
@@ -315,6 +321,7 @@ Partial Friend Class frmController
         If Grid.CurrentRow Is Nothing Then Exit Sub
         m_PenaltyEditHome = Home
         m_PenaltyEditPlace = Grid.CurrentRow.Index
+        m_PenaltyEdited = frmScoreboard.Penalties(Home)(m_PenaltyEditPlace)
         txtPenaltyEditPlayer.Text = CStr(frmScoreboard.Penalties(Home)(m_PenaltyEditPlace).Player)
         tsPenaltyEditTime.Time = frmScoreboard.Penalties(Home)(m_PenaltyEditPlace).Time
     End Sub

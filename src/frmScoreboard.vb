@@ -302,6 +302,8 @@ Public Class frmScoreboard
     Private Sub tmrClock_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrClock.Tick
         If hPeriodTime.Running AndAlso hPeriodTime.AtEnd Then
             hPeriodTime.Stop()
+            ' Penalty time is game time: it stops with the period.
+            If hPenaltyClock.Running Then PenaltyClockStartStop()
             PlaySound("EndOfPeriod")
         End If
         If hTimeOut.Running AndAlso hTimeOut.AtEnd Then

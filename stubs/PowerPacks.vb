@@ -305,35 +305,22 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks.Printing
         Public Property Form As Form
         Public Property PrintAction As System.Drawing.Printing.PrintAction
 
-        ''' <summary>The printer and its page settings; Nothing prints to the default printer.</summary>
+        ''' <summary>The printer and its page settings.</summary>
         Public Property PrinterSettings As System.Drawing.Printing.PrinterSettings
 
-        ''' <summary>The file written when PrintAction is PrintToFile.</summary>
         Public Property PrintFileName As String
 
         Public Sub Print(ByVal Form As Form, ByVal Options As PrintOption)
             Using Image As Bitmap = CaptureClientArea(Form), Doc As New System.Drawing.Printing.PrintDocument
                 Doc.DocumentName = DocumentName
-                If PrinterSettings IsNot Nothing Then
-                    Doc.PrinterSettings = PrinterSettings
-                    Doc.DefaultPageSettings = PrinterSettings.DefaultPageSettings
-                End If
-                If PrintAction = System.Drawing.Printing.PrintAction.PrintToFile Then
-                    Doc.PrinterSettings.PrintToFile = True
-                    Doc.PrinterSettings.PrintFileName = PrintFileName
-                End If
+                Doc.PrinterSettings = PrinterSettings
+                Doc.DefaultPageSettings = PrinterSettings.DefaultPageSettings
                 AddHandler Doc.PrintPage, Sub(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs)
                                               Dim M As Rectangle = e.MarginBounds
                                               Dim Scale As Single = Math.Min(M.Width / Image.Width, M.Height / Image.Height)
                                               e.Graphics.DrawImage(Image, M.X, M.Y, Image.Width * Scale, Image.Height * Scale)
                                           End Sub
-                If PrintAction = System.Drawing.Printing.PrintAction.PrintToPreview Then
-                    Using Preview As New PrintPreviewDialog With {.Document = Doc}
-                        Preview.ShowDialog(Form)
-                    End Using
-                Else
-                    Doc.Print()
-                End If
+                Doc.Print()
             End Using
         End Sub
 

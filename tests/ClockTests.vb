@@ -41,44 +41,20 @@ Public Class ClockTests
                    Try
                        Dim b = UI.Board(True)
                        Dim c = UI.Controller()
-                       c.tsPeriodTime.Time = New TimeSpan(0, 0, 1)
+                       ' The second typed into its box, with no Tab, is the one Set puts on the clock.
+                       UI.TypeKeys(c.tsPeriodTime.Controls.OfType(Of NumericUpDown)()(2).Controls.OfType(Of TextBox).Single(), Keys.D1)
                        c.btnSetTime.PerformClick()
                        Assert.Equal(New TimeSpan(0, 0, 1), b.ledtPeriodTime.Time)
+                       b.PenaltySave(True, -1, 5, New TimeSpan(0, 2, 0))
                        SoundPlayed()
                        c.btnStartStopAllClocks.PerformClick()
                        UI.Pump(1500)
-                       Assert.False(b.hPeriodTime.Running)
+                       ' Penalty time is game time: it stopped with the period.
+                       Assert.False(b.hPeriodTime.Running OrElse b.hPenaltyClock.Running)
                        Assert.Equal(TimeSpan.Zero, c.ledtPeriodTime.Time)
                        Assert.True(SoundPlayed())
                    Finally
                        UI.CloseAll()
-                   End Try
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub ClockCountsUpAfterChoosingUpInOptions()
-        Dim Saved As New GALRARIX.Options.OptionStore
-        Saved.Copy(SBOptions)
-        UI.Run(Sub()
-                   Try
-                       Dim b = UI.Board()
-                       UI.OnDialog(Sub(f)
-                                       ' The user picks Up in the clock direction's list.
-                                       Dim Box = DirectCast(f, frmOptions).dirClockDirection.Controls.OfType(Of ComboBox)().Single()
-                                       Box.SelectedIndex = TimeKeeper.CountDirectionEnum.Up
-                                       UI.Raise(Box, "OnSelectionChangeCommitted", EventArgs.Empty)
-                                       DirectCast(f, frmOptions).btnOk.PerformClick()
-                                   End Sub)
-                       b.btnOptions.PerformClick()
-                       Assert.Equal(TimeSpan.Zero, b.ledtPeriodTime.Time)
-                       b.AllClocksStartStop()
-                       UI.Pump(1100)
-                       Assert.Equal(New TimeSpan(0, 0, 1), b.ledtPeriodTime.Time)
-                   Finally
-                       UI.CloseAll()
-                       SBOptions.Copy(Saved)
-                       SBOptions.SaveToRegistry(AppName)
                    End Try
                End Sub)
     End Sub
@@ -116,8 +92,9 @@ Public Class ClockTests
                        Dim b = UI.Board(True)
                        Dim c = UI.Controller()
                        b.hPeriodTime.Start()
+                       Dim Before As String = Now.ToString("H:mm")
                        c.btnGameClock.PerformClick()
-                       Assert.Equal(Now.ToString("H:mm"), c.ledtPeriodTime.Text)
+                       Assert.Contains(c.ledtPeriodTime.Text, {Before, Now.ToString("H:mm")})
                        Assert.True(b.hPeriodTime.Running)
                        c.btnGameClock.PerformClick()
                        Assert.InRange(b.ledtPeriodTime.Time, New TimeSpan(0, 19, 59), New TimeSpan(0, 20, 0))

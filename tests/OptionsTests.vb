@@ -42,13 +42,11 @@ Public Class OptionsTests
                                     f.psTeamLogoHome.Picture = Logo
                                     f.tsGoal.Text = "Tor"
                                     f.tsPeriodLength.Time = New TimeSpan(0, 15, 0)
-                                    Dim Digits As ComboBox = f.dsDigitType.Controls.OfType(Of ComboBox).Single()
-                                    Digits.SelectedIndex = GALRARIX.LED.LEDTypeEnum.Font
-                                    UI.Raise(Digits, "OnSelectionChangeCommitted", EventArgs.Empty)
+                                    f.dsDigitType.Controls.OfType(Of ComboBox).Single().SelectedIndex = GALRARIX.LED.LEDTypeEnum.Font
+                                    f.dirClockDirection.Controls.OfType(Of ComboBox).Single().SelectedIndex = TimeKeeper.CountDirectionEnum.Up
                                     f.btnOk.PerformClick()
                                 End Sub)
                     b.btnOptions.PerformClick()
-                    ' The licence refuses the control screen, so OK hides it; it showed the settings before.
                     For Each Display As Form In {b, c}
                         Dim e As Control.ControlCollection = Display.Controls
                         Assert.Equal({"Eagles", "Tor"}, {e("lblTeamNameHome").Text, e("lblGoalHome").Text})
@@ -57,10 +55,14 @@ Public Class OptionsTests
                         Assert.NotNull(DirectCast(e("picTeamLogoHome"), PictureBox).Image)
                         Assert.Equal(5L, DirectCast(e("MyHighlight"), GALRARIX.Common.Highlight).Thickness)
                     Next
-                    Assert.False(c.Visible)
-                    Assert.Equal(New TimeSpan(0, 15, 0), b.ledtPeriodTime.Time)
+                    ' The period clock now counts up from 0:00 to the new length.
+                    Assert.Equal(New TimeSpan(0, 15, 0), b.hPeriodTime.Length)
+                    Assert.Equal(TimeSpan.Zero, b.ledtPeriodTime.Time)
                     UI.Press(b, Keys.Q)
                     Assert.Equal(1L, b.lednScoreHome.Value)
+                    b.AllClocksStartStop()
+                    UI.Pump(1100)
+                    Assert.Equal(New TimeSpan(0, 0, 1), b.ledtPeriodTime.Time)
                 Finally
                     UI.CloseAll()
                     IO.File.Delete(Logo)
@@ -81,12 +83,9 @@ Public Class OptionsTests
                 f.psTeamLogoHome.Picture = "logo.png"
                 f.ssHorn.Sound = "horn2.wav"
                 f.tsPeriodLength.Time = New TimeSpan(0, 15, 30)
-                Dim Direction As ComboBox = f.dirClockDirection.Controls.OfType(Of ComboBox).Single()
-                Direction.SelectedIndex = GALRARIX.Timing.TimeKeeper.CountDirectionEnum.Up
-                UI.Raise(Direction, "OnSelectionChangeCommitted", EventArgs.Empty)
-                Dim Digits As ComboBox = f.dsDigitType.Controls.OfType(Of ComboBox).Single()
-                Digits.SelectedIndex = GALRARIX.LED.LEDTypeEnum.Font
-                UI.Raise(Digits, "OnSelectionChangeCommitted", EventArgs.Empty)
+                ' The lists are changed with the keyboard: Down is first in each, Up and Font second.
+                UI.TypeKeys(f.dirClockDirection.Controls.OfType(Of ComboBox).Single(), Keys.Up)
+                UI.TypeKeys(f.dsDigitType.Controls.OfType(Of ComboBox).Single(), Keys.Down)
                 UI.Raise(f.chkSaveWindowState, "OnClick", EventArgs.Empty)
                 f.btnOk.PerformClick()
                 For Each s As GALRARIX.Options.OptionStore In {SBOptions, Saved(Before)}
@@ -169,14 +168,55 @@ Public Class OptionsTests
     End Sub
 
     <Fact>
-    Public Sub ShowControlScreenStaysUncheckedWithoutLicence()
+    Public Sub TheLicenceKeepsTheControlScreenClosed()
+        WithOptionsRestored(
+            Sub(Before)
+                Try
+                    ' Saved as shown, the control screen still does not open with the scoreboard.
+                    SBOptions.Text("ShowControlScreen") = CStr(CheckState.Checked)
+                    UI.Board()
+                    Assert.DoesNotContain(Application.OpenForms.Cast(Of Form)(), Function(f) TypeOf f Is frmController)
+                    Dim o As New frmOptions
+                    o.Show()
+                    o.chkShowControlScreen.CheckState = CheckState.Unchecked
+                    UI.Raise(o.chkShowControlScreen, "OnClick", EventArgs.Empty)
+                    Assert.Equal(CheckState.Unchecked, o.chkShowControlScreen.CheckState)
+                Finally
+                    UI.CloseAll()
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PrintKeysPrintsTheKeyPageLandscape()
+        Dim FileName As String = IO.Path.GetTempFileName()
+        Dim Client As Size
         UI.Run(Sub()
-                   Dim f As New frmOptions
-                   f.Show()
-                   UI.Raise(f.chkShowControlScreen, "OnClick", EventArgs.Empty)
-                   Assert.Equal(CheckState.Unchecked, f.chkShowControlScreen.CheckState)
-                   f.Close()
+                   Using f As New frmOptions
+                       f.Show()
+                       UI.Pump(200)
+                       Client = f.ClientSize
+                       f.PrintDialog1.PrinterSettings.PrintFileName = FileName
+                       ' The print dialog is answered with Print to file.
+                       UI.OnDialog(Sub(Dialog)
+                                       For Each Group As Control In Dialog.Controls
+                                           For Each ToFile In Group.Controls.OfType(Of CheckBox)().Where(Function(x) x.Text.StartsWith("Print to"))
+                                               ToFile.Checked = True
+                                           Next
+                                       Next
+                                       Dialog.Controls.OfType(Of Button)().First(Function(x) x.Text = "OK").PerformClick()
+                                   End Sub)
+                       f.btnPrintForm.PerformClick()
+                   End Using
                End Sub)
+        Dim Ps As String = IO.File.ReadAllText(FileName)
+        IO.File.Delete(FileName)
+        ' Mono writes PostScript: a wide page with one image of the client area, big enough to
+        ' hold the controls (a blank capture is about 5 KB).
+        Dim Media = Text.RegularExpressions.Regex.Match(Ps, "%%DocumentMedia: \S+ (\d+) (\d+)")
+        Assert.True(CInt(Media.Groups(1).Value) > CInt(Media.Groups(2).Value))
+        Assert.Contains($"/ImageMatrix [ {Client.Width} 0 0 -{Client.Height} ", Ps)
+        Assert.True(Ps.Length > 15000)
     End Sub
 
     <Fact>
@@ -265,6 +305,10 @@ Public Class OptionsTests
                        t.MaxMinutes = 99
                        t.Time = New TimeSpan(1, 30, 0)
                        Assert.Equal(New TimeSpan(0, 90, 0), t.Time)
+                       ' What is typed counts before the box loses the focus, within the maximum.
+                       Dim Minutes As TextBox = Parts(1).Controls.OfType(Of TextBox).Single()
+                       UI.TypeKeys(Minutes, Keys.D2, Keys.D0, Keys.D7)
+                       Assert.Equal(New TimeSpan(0, 99, 0), t.Time)
                    End Using
                End Sub)
     End Sub

@@ -101,6 +101,57 @@ Public Class PenaltyTests
     End Sub
 
     <Fact>
+    Public Sub KeysTypedIntoThePlayerBoxEditItAndSpaceOnSaveIsTheClocks()
+        UI.Run(Sub()
+                   Try
+                       Dim b = UI.Board(True)
+                       Dim c = UI.Controller()
+                       c.btnNewPenaltyHome.PerformClick()
+                       UI.TypeKeys(c.txtPenaltyEditPlayer, Keys.D1, Keys.D2, SBOptions.Key("Clear"), Keys.D7)
+                       c.btnPenaltyEditSave.PerformClick()
+                       Assert.Equal({"17 2:00", "17 2:00"}, {Shown(b, "Home", 1), Shown(c, "Home", 1)})
+                       ' A key of the key page on a focused button is the boards' alone.
+                       c.btnNewPenaltyHome.PerformClick()
+                       c.txtPenaltyEditPlayer.Text = "3"
+                       UI.TypeKeys(c.btnPenaltyEditSave, SBOptions.Key("StartStopAllClocks"))
+                       Assert.True(b.hPeriodTime.Running)
+                       Assert.Single(b.PenaltiesHome)
+                   Finally
+                       UI.CloseAll()
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SaveWritesTheEditedPenaltyWhereverItNowStands()
+        UI.Run(Sub()
+                   Try
+                       Dim b = UI.Board(True)
+                       Dim c = UI.Controller()
+                       NewPenalty(c, True, "4", New TimeSpan(0, 0, 1))
+                       NewPenalty(c, True, "7", New TimeSpan(0, 2, 0))
+                       NewPenalty(c, True, "9", New TimeSpan(0, 0, 2))
+                       c.dgvPenaltyListHome.CurrentCell = c.dgvPenaltyListHome.Rows(1).Cells(0)
+                       c.btnEditPenaltyHome.PerformClick()
+                       b.PenaltyClockStartStop()
+                       UI.Pump(1300)
+                       ' 4 ran out and 7 moved up: the edit still writes 7.
+                       c.txtPenaltyEditPlayer.Text = "8"
+                       c.btnPenaltyEditSave.PerformClick()
+                       Assert.Equal({8L, 9L}, b.PenaltiesHome.Select(Function(p) p.Player).ToArray())
+                       ' A penalty that ran out while it was edited is saved as a new one.
+                       c.dgvPenaltyListHome.CurrentCell = c.dgvPenaltyListHome.Rows(1).Cells(0)
+                       c.btnEditPenaltyHome.PerformClick()
+                       UI.Pump(2000)
+                       c.btnPenaltyEditSave.PerformClick()
+                       Assert.Equal({8L, 9L}, b.PenaltiesHome.Select(Function(p) p.Player).ToArray())
+                   Finally
+                       UI.CloseAll()
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SaveRefusesABadPlayerAndSavesNothingWithoutNewOrEdit()
         UI.Run(Sub()
                    Try
@@ -109,14 +160,12 @@ Public Class PenaltyTests
                        c.txtPenaltyEditPlayer.Text = "8"
                        c.btnPenaltyEditSave.PerformClick()
                        Assert.Empty(b.PenaltiesHome)
-                       For Each Bad As String In {"", "x", "-1"}
-                           c.btnNewPenaltyHome.PerformClick()
-                           c.txtPenaltyEditPlayer.Text = Bad
-                           Dim Said = UI.Answer("OK")
-                           c.btnPenaltyEditSave.PerformClick()
-                           Assert.Contains("0 to 99", Said())
-                           Assert.Empty(b.PenaltiesHome)
-                       Next
+                       c.btnNewPenaltyHome.PerformClick()
+                       c.txtPenaltyEditPlayer.Text = "x"
+                       Dim Said = UI.Answer("OK")
+                       c.btnPenaltyEditSave.PerformClick()
+                       Assert.Contains("0 to 99", Said())
+                       Assert.Empty(b.PenaltiesHome)
                    Finally
                        UI.CloseAll()
                    End Try

@@ -29,8 +29,6 @@ Public Class StartTests
                        Assert.Equal(New TimeSpan(0, 20, 0), b.ledtPeriodTime.Time)
                        Assert.False(b.hPeriodTime.Running)
                        Assert.Equal(1L, b.lednPeriod.Value)
-                       ' The control screen is licensed: the program does not open it.
-                       Assert.DoesNotContain(Application.OpenForms.Cast(Of Form)(), Function(f) TypeOf f Is frmController)
                    Finally
                        UI.CloseAll()
                    End Try

@@ -67,6 +67,26 @@ Friend Module UI
     End Sub
 
     ''' <summary>
+    ''' Types keys into a control as the keyboard does, after giving it the focus (a box with its
+    ''' text selected): each key goes through the message loop, the form's key preview and the
+    ''' control itself.
+    ''' </summary>
+    Friend Sub TypeKeys(ByVal Target As Control, ByVal ParamArray Typed() As Keys)
+        Dim Forms As Reflection.Assembly = GetType(Form).Assembly
+        Dim Msg As Type = Forms.GetType("System.Windows.Forms.Msg")
+        Dim Post = Forms.GetType("System.Windows.Forms.XplatUI").GetMethod("PostMessage", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic, Nothing, {GetType(IntPtr), Msg, GetType(IntPtr), GetType(IntPtr)}, Nothing)
+        Target.Focus()
+        If TypeOf Target Is TextBox Then DirectCast(Target, TextBox).SelectAll()
+        For Each Key As Keys In Typed
+            ' WM_KEYDOWN, then WM_KEYUP.
+            For Each Message As Integer In {&H100, &H101}
+                Post.Invoke(Nothing, {Target.Handle, [Enum].ToObject(Msg, Message), New IntPtr(Key), IntPtr.Zero})
+            Next
+            Pump()
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Runs the action on the next modal window (a message box or a dialog) that opens, while
     ''' the code that opened it waits.
     ''' </summary>

@@ -8,6 +8,7 @@ Namespace Global.GALRARIX.Options
 
         Private ReadOnly Caption As New Label With {.TextAlign = ContentAlignment.MiddleLeft}
         Private WithEvents Box As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
+        Private Setting As Boolean
 
         ''' <summary>
         ''' Raised when the user picks a direction; setting ClockDirectionSetting does not raise it.
@@ -39,7 +40,9 @@ Namespace Global.GALRARIX.Options
                 Return Box.SelectedIndex
             End Get
             Set(ByVal value As GALRARIX.Timing.TimeKeeper.CountDirectionEnum)
+                Setting = True
                 Box.SelectedIndex = value
+                Setting = False
             End Set
         End Property
 
@@ -62,8 +65,11 @@ Namespace Global.GALRARIX.Options
             End Set
         End Property
 
-        Private Sub Box_SelectionChangeCommitted(ByVal sender As Object, ByVal e As EventArgs) Handles Box.SelectionChangeCommitted
-            RaiseEvent ClockDirectionChanged(Me, ClockDirectionSetting)
+        ''' <summary>
+        ''' A choice by mouse or keyboard; Mono raises SelectionChangeCommitted for the mouse only.
+        ''' </summary>
+        Private Sub Box_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Box.SelectedIndexChanged
+            If Not Setting Then RaiseEvent ClockDirectionChanged(Me, ClockDirectionSetting)
         End Sub
 
     End Class

@@ -8,6 +8,7 @@ Namespace Global.GALRARIX.Options
 
         Private ReadOnly Caption As New Label With {.AutoSize = True}
         Private WithEvents Box As New ComboBox With {.Top = 16, .DropDownStyle = ComboBoxStyle.DropDownList}
+        Private Setting As Boolean
 
         ''' <summary>
         ''' Raised when the user picks a digit type; setting DigitTypeSetting does not raise it.
@@ -36,7 +37,9 @@ Namespace Global.GALRARIX.Options
                 Return Box.SelectedIndex
             End Get
             Set(ByVal value As GALRARIX.LED.LEDTypeEnum)
+                Setting = True
                 Box.SelectedIndex = value
+                Setting = False
             End Set
         End Property
 
@@ -54,8 +57,11 @@ Namespace Global.GALRARIX.Options
         ''' </summary>
         Public Property DigitSize As Long
 
-        Private Sub Box_SelectionChangeCommitted(ByVal sender As Object, ByVal e As EventArgs) Handles Box.SelectionChangeCommitted
-            RaiseEvent DigitTypeChanged(Me, DigitTypeSetting)
+        ''' <summary>
+        ''' A choice by mouse or keyboard; Mono raises SelectionChangeCommitted for the mouse only.
+        ''' </summary>
+        Private Sub Box_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Box.SelectedIndexChanged
+            If Not Setting Then RaiseEvent DigitTypeChanged(Me, DigitTypeSetting)
         End Sub
 
     End Class

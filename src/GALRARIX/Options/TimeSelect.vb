@@ -25,6 +25,7 @@ Namespace Global.GALRARIX.Options
                 Part.Width = 40
                 Controls.Add(Part)
                 AddHandler Part.ValueChanged, AddressOf Part_ValueChanged
+                AddHandler Part.TextChanged, AddressOf Part_ValueChanged
             Next
             Caption.Width = 100
             MaxHours = 23
@@ -163,9 +164,20 @@ Namespace Global.GALRARIX.Options
             Caption.Height = Parts(0).Height
         End Sub
 
+        ''' <summary>
+        ''' The number that a box shows, typed or spun, within its maximum; an empty box counts as
+        ''' 0. Value is not read: Mono's box takes a typed number into it only when it loses the
+        ''' focus, and reading it while the box is empty puts the old number back.
+        ''' </summary>
+        Private Shared Function Shown(ByVal Part As NumericUpDown) As Decimal
+            Dim Typed As Decimal
+            Decimal.TryParse(Part.Text, Typed)
+            Return Math.Max(Part.Minimum, Math.Min(Part.Maximum, Typed))
+        End Function
+
         Private Sub Part_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
             If Setting Then Exit Sub
-            Dim NewTime As New TimeSpan(Parts(0).Value, Parts(1).Value, Parts(2).Value)
+            Dim NewTime As New TimeSpan(Shown(Parts(0)), Shown(Parts(1)), Shown(Parts(2)))
             If NewTime = m_Time Then Exit Sub
             m_Time = NewTime
             RaiseEvent TimeChanged(Me, NewTime)
