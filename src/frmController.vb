@@ -322,8 +322,8 @@ Partial Friend Class frmController
         m_PenaltyEditHome = Home
         m_PenaltyEditPlace = Grid.CurrentRow.Index
         m_PenaltyEdited = frmScoreboard.Penalties(Home)(m_PenaltyEditPlace)
-        txtPenaltyEditPlayer.Text = CStr(frmScoreboard.Penalties(Home)(m_PenaltyEditPlace).Player)
-        tsPenaltyEditTime.Time = frmScoreboard.Penalties(Home)(m_PenaltyEditPlace).Time
+        txtPenaltyEditPlayer.Text = CStr(m_PenaltyEdited.Player)
+        tsPenaltyEditTime.Time = m_PenaltyEdited.Time
     End Sub
 
     Private Sub btnDeletePenalty_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeletePenaltyHome.Click, btnDeletePenaltyVisitor.Click
