@@ -253,7 +253,7 @@ Partial Friend Class frmController
         End Select
     End Sub
 
-    Private Sub HighlightNothing_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnScoreVisitorPlus1.Enter, btnStartStopPeriodClock.Enter, btnScoreVisitorMinus1.Enter, btnScoreHomePlus1.Enter, btnSetTime.Enter, btnResetClock.Enter, btnPeriodPlus1.Enter, btnPeriodMinus1.Enter, btnScoreHomeMinus1.Enter, btnExit.Enter, shpGoalHome.Enter, btnStartStopAllClocks.Enter, btnShotsOnGoalVisitorPlus1.Enter, btnShotsOnGoalVisitorMinus1.Enter, btnShotsOnGoalMinus1.Enter, btnShotsOnGoalHomePlus1.Enter, btnPenaltyEditSave.Enter, btnNewPenaltyVisitor.Enter, btnNewPenaltyHome.Enter, btnEditPenaltyVisitor.Enter, btnEditPenaltyHome.Enter, btnDeletePenaltyVisitor.Enter, btnDeletePenaltyHome.Enter, shpOuter.Enter, ShapeContainer1.Enter, shpPenaltyIndicatorHome2.Enter, tsPeriodTime.Enter, tsPenaltyEditTime.Enter, txtPenaltyEditPlayer.Enter, shpGoalVisitor.Enter, btnTimeOut.Enter, btnOptions.Enter, btnHelp.Enter, shpPenaltyIndicatorHome1.Enter, shpPenaltyIndicatorVisitor2.Enter, shpPenaltyIndicatorVisitor1.Enter, btnBuzzer.Enter, btnHorn.Enter, shpInner.Enter
+    Private Sub HighlightNothing_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnScoreVisitorPlus1.Enter, btnStartStopPeriodClock.Enter, btnScoreVisitorMinus1.Enter, btnScoreHomePlus1.Enter, btnSetTime.Enter, btnResetClock.Enter, btnPeriodPlus1.Enter, btnPeriodMinus1.Enter, btnScoreHomeMinus1.Enter, btnExit.Enter, shpGoalHome.Enter, btnStartStopAllClocks.Enter, btnShotsOnGoalVisitorPlus1.Enter, btnShotsOnGoalVisitorMinus1.Enter, btnShotsOnGoalMinus1.Enter, btnShotsOnGoalHomePlus1.Enter, btnPenaltyEditSave.Enter, btnNewPenaltyVisitor.Enter, btnNewPenaltyHome.Enter, btnEditPenaltyVisitor.Enter, btnEditPenaltyHome.Enter, btnDeletePenaltyVisitor.Enter, btnDeletePenaltyHome.Enter, shpOuter.Enter, ShapeContainer1.Enter, shpPenaltyIndicatorHome2.Enter, tsPeriodTime.Enter, tsPenaltyEditTime.Enter, txtPenaltyEditPlayer.Enter, shpGoalVisitor.Enter, btnTimeOut.Enter, btnOptions.Enter, btnHelp.Enter, shpPenaltyIndicatorHome1.Enter, shpPenaltyIndicatorVisitor2.Enter, shpPenaltyIndicatorVisitor1.Enter, btnBuzzer.Enter, btnHorn.Enter, shpInner.Enter, dgvPenaltyListHome.Enter, dgvPenaltyListVisitor.Enter
         'clicked a control that has no highlight, reset the highligt to nothing
         MyHighlight.SelectNothing()
     End Sub
@@ -290,6 +290,8 @@ Partial Friend Class frmController
     Dim m_PenaltyEditPlace As Integer = cNoPenaltyEdit
     ''' <summary>The penalty that Edit Selected loaded, found again by Save wherever it stands then.</summary>
     Dim m_PenaltyEdited As frmScoreboard.Penalty
+    ''' <summary>The time that Edit Selected put into the editor.</summary>
+    Dim m_PenaltyEditLoaded As TimeSpan
 
     Private Sub btnPenaltyEditSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPenaltyEditSave.Click
         If m_PenaltyEditPlace = cNoPenaltyEdit Then Exit Sub
@@ -300,7 +302,9 @@ Partial Friend Class frmController
         End If
         ' A penalty ahead may have run out meanwhile; one that ran out itself is saved as new (-1).
         If m_PenaltyEditPlace >= 0 Then m_PenaltyEditPlace = frmScoreboard.Penalties(m_PenaltyEditHome).IndexOf(m_PenaltyEdited)
-        frmScoreboard.PenaltySave(m_PenaltyEditHome, m_PenaltyEditPlace, Player, tsPenaltyEditTime.Time)
+        ' A time left as Edit Selected loaded it is the penalty's own, which counted on meanwhile.
+        Dim Time As TimeSpan = If(m_PenaltyEditPlace >= 0 AndAlso tsPenaltyEditTime.Time = m_PenaltyEditLoaded, m_PenaltyEdited.Time, tsPenaltyEditTime.Time)
+        frmScoreboard.PenaltySave(m_PenaltyEditHome, m_PenaltyEditPlace, Player, Time)
         m_PenaltyEditPlace = cNoPenaltyEdit
     End Sub
 
@@ -324,6 +328,7 @@ Partial Friend Class frmController
         m_PenaltyEdited = frmScoreboard.Penalties(Home)(m_PenaltyEditPlace)
         txtPenaltyEditPlayer.Text = CStr(m_PenaltyEdited.Player)
         tsPenaltyEditTime.Time = m_PenaltyEdited.Time
+        m_PenaltyEditLoaded = tsPenaltyEditTime.Time
     End Sub
 
     Private Sub btnDeletePenalty_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeletePenaltyHome.Click, btnDeletePenaltyVisitor.Click

@@ -211,9 +211,12 @@ Public Class frmScoreboard
             ApplyOptionsTo(f)
         Next
         If hPeriodTime.CountDirection <> SBOptions.ClockDirection("ClockDirection") OrElse hPeriodTime.Length <> SBOptions.Time("PeriodLength") Then
+            ' A clock that turns round keeps the game time left: what was run is now left, and back.
+            If hPeriodTime.CountDirection <> SBOptions.ClockDirection("ClockDirection") Then hPeriodTime.Time = hPeriodTime.Length - hPeriodTime.Time
+            Dim NewLength As Boolean = hPeriodTime.Length <> SBOptions.Time("PeriodLength")
             hPeriodTime.CountDirection = SBOptions.ClockDirection("ClockDirection")
             hPeriodTime.Length = SBOptions.Time("PeriodLength")
-            If Not hPeriodTime.Running Then hPeriodTime.Reset()
+            If NewLength AndAlso Not hPeriodTime.Running Then hPeriodTime.Reset()
         End If
         hTimeOut.Length = SBOptions.Time("TimeOutLength")
 
@@ -335,7 +338,7 @@ Public Class frmScoreboard
             DirectCast(c("lednShotsOnGoalVisitor"), LEDNumber).Value = m_ShotsVisitor
             DirectCast(c("lednPeriod"), LEDNumber).Value = m_Period
             If m_ShowTimeOfDay Then
-                c("ledtPeriodTime").Text = Now.ToString("H:mm")
+                c("ledtPeriodTime").Text = Now.ToString("H:mm", Globalization.CultureInfo.InvariantCulture)
             ElseIf hTimeOut.Running Then
                 DirectCast(c("ledtPeriodTime"), LEDTime).Time = AsShown(hTimeOut.Time)
             Else
@@ -384,7 +387,12 @@ Public Class frmScoreboard
         If Light.FillColor <> Wanted Then Light.FillColor = Wanted
     End Sub
 
+    ''' <summary>
+    ''' Shows a team's penalties in its list, a row each in order. The selected row stays with its
+    ''' penalty when one ahead of it leaves.
+    ''' </summary>
     Private Shared Sub ShowPenaltyList(ByVal Grid As DataGridView, ByVal List As List(Of Penalty))
+        Dim Selected As Penalty = TryCast(Grid.CurrentRow?.Tag, Penalty)
         Do While Grid.Rows.Count > List.Count
             Grid.Rows.RemoveAt(Grid.Rows.Count - 1)
         Loop
@@ -397,7 +405,9 @@ Public Class frmScoreboard
             For Col As Integer = 0 To 1
                 If Not Cells(Col).Equals(Grid.Rows(i).Cells(Col).Value) Then Grid.Rows(i).Cells(Col).Value = Cells(Col)
             Next
+            Grid.Rows(i).Tag = List(i)
         Next
+        If List.Contains(Selected) AndAlso Grid.CurrentRow?.Tag IsNot Selected Then Grid.CurrentCell = Grid.Rows(List.IndexOf(Selected)).Cells(0)
     End Sub
 
 #End Region
@@ -516,7 +526,8 @@ Public Class frmScoreboard
     End Sub
 
     ''' <summary>
-    ''' Where the period clock runs, stops it and the penalty clock; else starts them all.
+    ''' Where the period clock runs, stops it and the penalty clock; else starts them all, unless
+    ''' the period clock stands at its end.
     ''' </summary>
     Friend Sub AllClocksStartStop()
         If hPeriodTime.Running Then
@@ -524,7 +535,7 @@ Public Class frmScoreboard
             If hPenaltyClock.Running Then PenaltyClockStartStop()
         Else
             hPeriodTime.Start()
-            If Not hPenaltyClock.Running Then PenaltyClockStartStop()
+            If hPeriodTime.Running AndAlso Not hPenaltyClock.Running Then PenaltyClockStartStop()
         End If
         UpdateDisplays()
     End Sub
@@ -753,8 +764,8 @@ Public Class frmScoreboard
     End Function
 
     ''' <summary>
-    ''' Sets the game's value behind an element, kept within the element's range. A penalty place
-    ''' that is empty gets a new penalty.
+    ''' Sets the game's value behind an element, kept within the element's range. The first penalty
+    ''' place that is empty gets a new penalty; the one behind it takes nothing.
     ''' </summary>
     Private Sub SetEntry(ByVal Element As Control, ByVal Value As Long)
         If Element Is Nothing Then Exit Sub
@@ -769,6 +780,7 @@ Public Class frmScoreboard
             Case Else
                 Dim Home As Boolean = Element.Name.Contains("Home")
                 Dim Place As Integer = CInt(Element.Name.Substring(Element.Name.Length - 1)) - 1
+                If Place > Penalties(Home).Count Then Exit Sub
                 If Place >= Penalties(Home).Count Then PenaltySave(Home, -1, 0, TimeSpan.Zero)
                 Place = Math.Min(Place, Penalties(Home).Count - 1)
                 If Element.Name.StartsWith("ledt") Then

@@ -53,6 +53,9 @@ Public Class ClockTests
                        Assert.False(b.hPeriodTime.Running OrElse b.hPenaltyClock.Running)
                        Assert.Equal(TimeSpan.Zero, c.ledtPeriodTime.Time)
                        Assert.True(SoundPlayed())
+                       ' At its end the period clock does not start again, nor does the penalty clock.
+                       c.btnStartStopAllClocks.PerformClick()
+                       Assert.False(b.hPenaltyClock.Running)
                    Finally
                        UI.CloseAll()
                    End Try
@@ -88,17 +91,21 @@ Public Class ClockTests
     <Fact>
     Public Sub GameClockSwitchShowsTheTimeOfDayAndBack()
         UI.Run(Sub()
+                   ' Also where the culture's time separator is not a colon.
+                   Dim Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+                   Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("fi-FI")
                    Try
                        Dim b = UI.Board(True)
                        Dim c = UI.Controller()
                        b.hPeriodTime.Start()
-                       Dim Before As String = Now.ToString("H:mm")
+                       Dim Before As String = Now.ToString("H\:mm")
                        c.btnGameClock.PerformClick()
-                       Assert.Contains(c.ledtPeriodTime.Text, {Before, Now.ToString("H:mm")})
+                       Assert.Contains(c.ledtPeriodTime.Text, {Before, Now.ToString("H\:mm")})
                        Assert.True(b.hPeriodTime.Running)
                        c.btnGameClock.PerformClick()
                        Assert.InRange(b.ledtPeriodTime.Time, New TimeSpan(0, 19, 59), New TimeSpan(0, 20, 0))
                    Finally
+                       Threading.Thread.CurrentThread.CurrentCulture = Culture
                        UI.CloseAll()
                    End Try
                End Sub)

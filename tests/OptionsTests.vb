@@ -63,6 +63,22 @@ Public Class OptionsTests
                     b.AllClocksStartStop()
                     UI.Pump(1100)
                     Assert.Equal(New TimeSpan(0, 0, 1), b.ledtPeriodTime.Time)
+                    ' Turned round, running or stopped, the clock keeps the game time left.
+                    Dim TurnTo = Sub(Direction As TimeKeeper.CountDirectionEnum)
+                                     UI.OnDialog(Sub(Dialog)
+                                                     DirectCast(Dialog, frmOptions).dirClockDirection.Controls.OfType(Of ComboBox).Single().SelectedIndex = Direction
+                                                     DirectCast(Dialog, frmOptions).btnOk.PerformClick()
+                                                 End Sub)
+                                     b.btnOptions.PerformClick()
+                                 End Sub
+                    TurnTo(TimeKeeper.CountDirectionEnum.Down)
+                    UI.Pump(200)
+                    Assert.True(b.hPeriodTime.Running)
+                    Assert.InRange(b.hPeriodTime.Time, New TimeSpan(0, 14, 55), New TimeSpan(0, 14, 59))
+                    b.AllClocksStartStop()
+                    Dim Left As TimeSpan = b.hPeriodTime.Time
+                    TurnTo(TimeKeeper.CountDirectionEnum.Up)
+                    Assert.Equal(New TimeSpan(0, 15, 0) - Left, b.hPeriodTime.Time)
                 Finally
                     UI.CloseAll()
                     IO.File.Delete(Logo)

@@ -83,6 +83,10 @@ Public Class PenaltyTests
                        NewPenalty(c, False, "4", New TimeSpan(0, 2, 0))
                        NewPenalty(c, False, "5", New TimeSpan(0, 2, 0))
                        NewPenalty(c, False, "6", New TimeSpan(0, 2, 0))
+                       ' Arrows in a list move its rows, not the element that was selected before.
+                       c.MyHighlight.SelectedElement(c.lednScoreVisitor)
+                       UI.TypeKeys(c.dgvPenaltyListVisitor, Keys.Up)
+                       Assert.Equal(0L, b.lednScoreVisitor.Value)
                        c.dgvPenaltyListVisitor.CurrentCell = c.dgvPenaltyListVisitor.Rows(1).Cells(0)
                        c.btnEditPenaltyVisitor.PerformClick()
                        Assert.Equal({"5", "00:02:00"}, {c.txtPenaltyEditPlayer.Text, c.tsPenaltyEditTime.Time.ToString()})
@@ -135,16 +139,20 @@ Public Class PenaltyTests
                        c.btnEditPenaltyHome.PerformClick()
                        b.PenaltyClockStartStop()
                        UI.Pump(1300)
-                       ' 4 ran out and 7 moved up: the edit still writes 7.
+                       ' 4 ran out and 7 moved up: the edit still writes 7, and its time ran on.
                        c.txtPenaltyEditPlayer.Text = "8"
                        c.btnPenaltyEditSave.PerformClick()
                        Assert.Equal({8L, 9L}, b.PenaltiesHome.Select(Function(p) p.Player).ToArray())
+                       Assert.InRange(b.PenaltiesHome(0).Time.TotalSeconds, 118, 119.5)
+                       ' The selected row moved up with it: Delete Selected takes it.
+                       c.btnDeletePenaltyHome.PerformClick()
+                       Assert.Equal({9L}, b.PenaltiesHome.Select(Function(p) p.Player).ToArray())
                        ' A penalty that ran out while it was edited is saved as a new one.
-                       c.dgvPenaltyListHome.CurrentCell = c.dgvPenaltyListHome.Rows(1).Cells(0)
+                       c.dgvPenaltyListHome.CurrentCell = c.dgvPenaltyListHome.Rows(0).Cells(0)
                        c.btnEditPenaltyHome.PerformClick()
                        UI.Pump(2000)
                        c.btnPenaltyEditSave.PerformClick()
-                       Assert.Equal({8L, 9L}, b.PenaltiesHome.Select(Function(p) p.Player).ToArray())
+                       Assert.Equal({9L}, b.PenaltiesHome.Select(Function(p) p.Player).ToArray())
                    Finally
                        UI.CloseAll()
                    End Try
@@ -177,6 +185,10 @@ Public Class PenaltyTests
         UI.Run(Sub()
                    Try
                        Dim b = UI.Board()
+                       ' The second place takes nothing while the first is empty.
+                       b.MyHighlight.SelectedElement(b.lednPenaltyPlayerHome2)
+                       UI.Press(b, Keys.D1)
+                       Assert.Empty(b.PenaltiesHome)
                        b.PenaltyClockStartStop()
                        b.MyHighlight.SelectedElement(b.lednPenaltyPlayerHome1)
                        UI.Press(b, Keys.D2)
