@@ -92,7 +92,7 @@ Partial Class frmController
         Me.dgvPenaltyListVisitor = New System.Windows.Forms.DataGridView()
         Me.colVisitorPlayer = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colVisitorPenalty = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.btnShotsOnGoalMinus1 = New System.Windows.Forms.Button()
+        Me.btnShotsOnGoalHomeMinus1 = New System.Windows.Forms.Button()
         Me.btnShotsOnGoalHomePlus1 = New System.Windows.Forms.Button()
         Me.btnShotsOnGoalVisitorMinus1 = New System.Windows.Forms.Button()
         Me.btnShotsOnGoalVisitorPlus1 = New System.Windows.Forms.Button()
@@ -992,16 +992,16 @@ Partial Class frmController
         Me.colVisitorPenalty.ReadOnly = True
         Me.colVisitorPenalty.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         '
-        'btnShotsOnGoalMinus1
+        'btnShotsOnGoalHomeMinus1
         '
-        Me.btnShotsOnGoalMinus1.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!)
-        Me.btnShotsOnGoalMinus1.Location = New System.Drawing.Point(87, 323)
-        Me.btnShotsOnGoalMinus1.Name = "btnShotsOnGoalMinus1"
-        Me.btnShotsOnGoalMinus1.Size = New System.Drawing.Size(55, 32)
-        Me.btnShotsOnGoalMinus1.TabIndex = 60
-        Me.btnShotsOnGoalMinus1.TabStop = False
-        Me.btnShotsOnGoalMinus1.Text = "- 1"
-        Me.btnShotsOnGoalMinus1.UseVisualStyleBackColor = True
+        Me.btnShotsOnGoalHomeMinus1.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!)
+        Me.btnShotsOnGoalHomeMinus1.Location = New System.Drawing.Point(87, 323)
+        Me.btnShotsOnGoalHomeMinus1.Name = "btnShotsOnGoalHomeMinus1"
+        Me.btnShotsOnGoalHomeMinus1.Size = New System.Drawing.Size(55, 32)
+        Me.btnShotsOnGoalHomeMinus1.TabIndex = 60
+        Me.btnShotsOnGoalHomeMinus1.TabStop = False
+        Me.btnShotsOnGoalHomeMinus1.Text = "- 1"
+        Me.btnShotsOnGoalHomeMinus1.UseVisualStyleBackColor = True
         '
         'btnShotsOnGoalHomePlus1
         '
@@ -1192,7 +1192,7 @@ Partial Class frmController
         Me.Controls.Add(Me.btnScoreHomeMinus1)
         Me.Controls.Add(Me.btnShotsOnGoalVisitorMinus1)
         Me.Controls.Add(Me.btnShotsOnGoalVisitorPlus1)
-        Me.Controls.Add(Me.btnShotsOnGoalMinus1)
+        Me.Controls.Add(Me.btnShotsOnGoalHomeMinus1)
         Me.Controls.Add(Me.btnShotsOnGoalHomePlus1)
         Me.Controls.Add(Me.dgvPenaltyListVisitor)
         Me.Controls.Add(Me.dgvPenaltyListHome)
@@ -1326,7 +1326,7 @@ Partial Class frmController
     Friend WithEvents colHomePenalty As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colVisitorPlayer As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colVisitorPenalty As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents btnShotsOnGoalMinus1 As System.Windows.Forms.Button
+    Friend WithEvents btnShotsOnGoalHomeMinus1 As System.Windows.Forms.Button
     Friend WithEvents btnShotsOnGoalHomePlus1 As System.Windows.Forms.Button
     Friend WithEvents btnShotsOnGoalVisitorMinus1 As System.Windows.Forms.Button
     Friend WithEvents btnShotsOnGoalVisitorPlus1 As System.Windows.Forms.Button

@@ -31,7 +31,7 @@ Public Class ScoreboardTests
                        c.btnShotsOnGoalVisitorPlus1.PerformClick()
                        c.btnShotsOnGoalVisitorPlus1.PerformClick()
                        c.btnShotsOnGoalVisitorMinus1.PerformClick()
-                       c.btnShotsOnGoalMinus1.PerformClick()
+                       c.btnShotsOnGoalHomeMinus1.PerformClick()
                        c.btnPeriodPlus1.PerformClick()
                        c.btnPeriodPlus1.PerformClick()
                        c.btnPeriodMinus1.PerformClick()
