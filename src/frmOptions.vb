@@ -156,14 +156,6 @@ Friend Class frmOptions
         ssEndOfPeriod.Sound = PageOptionStore.SoundDefault("EndOfPeriod")
     End Sub
 
-    ''' <summary>
-    ''' This routine has no Handles clause. tsPeriodHalf_TextChanged1 below is the one wired to the
-    ''' control.
-    ''' </summary>
-    Private Sub tsPeriodHalf_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        PageOptionStore.Text("PeriodHalf") = tsPeriodHalf.Text
-    End Sub
-
     Private Sub dsDigitType_DigitTypeChanged(ByRef sender As GALRARIX.Options.DigitTypeSelect, ByVal NewSetting As GALRARIX.LED.LEDTypeEnum) Handles dsDigitType.DigitTypeChanged
         PageOptionStore.DigitType("DigitType") = NewSetting
     End Sub
@@ -267,7 +259,7 @@ Friend Class frmOptions
         PageOptionStore.Text("Player") = tsPlayer.Text
     End Sub
 
-    Private Sub tsPeriodHalf_TextChanged1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsPeriodHalf.TextChanged
+    Private Sub tsPeriodHalf_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsPeriodHalf.TextChanged
         PageOptionStore.Text("PeriodHalf") = tsPeriodHalf.Text
     End Sub
 
