@@ -11,9 +11,6 @@ Partial Friend Class frmController
     Dim m_oWindowState As WindowState
     Dim m_oStretch As Stretch
     Dim m_oCover As New RedrawCover(Me)
-    Dim m_iListViewColsHome() As Integer
-    Dim m_iListViewColsVisitor() As Integer
-    Dim m_Stretching As Boolean
 
     Dim tasTeamNames As TextAutoSize
     Dim tasPenaltyIndicators As TextAutoSize
