@@ -146,7 +146,7 @@ Partial Friend Class frmController
         m_oStretch.RecordProps()
 
         'Window State Control
-        m_oWindowState = New WindowState("Hockey Scoreboard Pro", cWindowName, Me)
+        m_oWindowState = New WindowState(AppName, cWindowName, Me)
         If SaveWindowState() Then
             m_oWindowState.Load()
         End If

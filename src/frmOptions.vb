@@ -19,7 +19,7 @@ Friend Class frmOptions
     Private Sub frmOptions_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         If Me.DialogResult = Windows.Forms.DialogResult.OK Then 'If the user clicked okay than save the changes
             SBOptions.Copy(PageOptionStore)
-            SBOptions.SaveToRegistry("Hockey Scoreboard Pro")
+            SBOptions.SaveToRegistry(AppName)
         End If
         ' The form is disposed here, so each showing of the options needs a new instance.
         Me.Dispose()
