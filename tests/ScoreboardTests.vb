@@ -1,5 +1,5 @@
 ''' <summary>
-''' The scoreboard's game jobs, through the control screen's buttons and the keys, shown on both
+''' The scoreboard's game, played through the control screen's buttons and the keys, shown on both
 ''' windows.
 ''' </summary>
 Public Class ScoreboardTests
